@@ -1,0 +1,57 @@
+Partial Class FrmPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents TxtTamaño As System.Windows.Forms.TextBox
+    Friend WithEvents BtnExportarTxt As System.Windows.Forms.Button
+    Friend WithEvents BtnExportarPortapapeles As System.Windows.Forms.Button
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabGenChecksumArchivo As System.Windows.Forms.TabPage
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents BtnExaminarGen As System.Windows.Forms.Button
+    Friend WithEvents TxtRutaArchivoGen As System.Windows.Forms.TextBox
+    Friend WithEvents TabVerChecksumArchivo As System.Windows.Forms.TabPage
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ArchivoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalirToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AyudaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AcercaDeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChkSHA256 As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtSHA512 As System.Windows.Forms.TextBox
+    Friend WithEvents ChkSHA512 As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtSHA384 As System.Windows.Forms.TextBox
+    Friend WithEvents ChkSHA384 As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtSHA256 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSHA1 As System.Windows.Forms.TextBox
+    Friend WithEvents ChkSHA1 As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtMD5 As System.Windows.Forms.TextBox
+    Friend WithEvents ChkMD5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents BtnCalcularChecksums As System.Windows.Forms.Button
+    Friend WithEvents PBChecksumContinuoGen As System.Windows.Forms.ProgressBar
+    Friend WithEvents PBChecksumVacioGen As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtChecksumVer As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BtnExaminarVer As System.Windows.Forms.Button
+    Friend WithEvents TxtRutaArchivoVer As System.Windows.Forms.TextBox
+    Friend WithEvents PBChecksumContinuoVer As System.Windows.Forms.ProgressBar
+    Friend WithEvents PBChecksumVacioVer As System.Windows.Forms.ProgressBar
+    Friend WithEvents CmbChecksumsVer As System.Windows.Forms.ComboBox
+    Friend WithEvents LblMensajeVer As System.Windows.Forms.Label
+    Friend WithEvents BtnPegarVer As System.Windows.Forms.Button
+    Friend WithEvents BtnVerificar As System.Windows.Forms.Button
+    Friend WithEvents TabCompararArchivos As System.Windows.Forms.TabPage
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents BtnCompararArchivos As System.Windows.Forms.Button
+    Friend WithEvents CmbChecksumCMP As System.Windows.Forms.ComboBox
+    Friend WithEvents PBVacioComparar As System.Windows.Forms.ProgressBar
+    Friend WithEvents PBContinuoComparar As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents BtnExaminar2CMP As System.Windows.Forms.Button
+    Friend WithEvents TxtArchivo2CMP As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents BtnExaminar1CMP As System.Windows.Forms.Button
+    Friend WithEvents TxtArchivo1CMP As System.Windows.Forms.TextBox
+End Class

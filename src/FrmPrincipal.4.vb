@@ -1,0 +1,241 @@
+Imports System.IO
+Imports System.Threading
+
+Partial Public Class FrmPrincipal
+    Inherits System.Windows.Forms.Form
+    Private CGAC As Thread
+    Private GAC_Maximo As Integer
+
+    'Requerido por el Diseñador de Windows Forms
+
+#Region " Funciones Privadas "
+    ''' <summary>
+    ''' Returns False on any exception raised while creating the marker file, not only on access
+    ''' errors.
+    ''' </summary>
+    Private Function ChecarPermisos(ByVal Ruta As String) As Boolean
+        Try
+            ' The marker name is appended to Ruta as it is, so Ruta must end in a separator for
+            ' the file to land inside the folder. The marker is closed but left on disk.
+            File.Create(Ruta & "PDTGKSeIloDL5lSR.exist").Close()
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    Private Sub GenerarChecksums(ByVal Mask As String, ByVal Option_Level As Integer)
+        'GCAC: GenerarChecksumsArchivosCarpeta
+        Dim GCAC_RutaVirtual As String = TxtCarpetaGCAEC.Text
+        ' GCAC_RutaVirtual follows the folder in progress so messages name it, while GCAC_RutaReal
+        ' stays the chosen root.
+        Dim GCAC_RutaReal As String = TxtCarpetaGCAEC.Text
+
+        Try
+
+            'Primero comprobar que si haber si existen carpetas en el target
+            Dim Subfolders As String() = Directory.GetDirectories(GCAC_RutaReal, "*", SearchOption.TopDirectoryOnly)
+
+            ' With subfolders, the root is read at top level only and each subfolder is then
+            ' searched with Option_Level. Without subfolders, only the root's own files are read.
+            If Subfolders.Length > 0 Then
+
+                'Proceso: Carpeta Principal... ¿Sus archivos coinciden con la mascara?
+
+                'Checksum la carpeta principal, esto siempre va a suceder...
+                Dim GCAC_Archivos As String() = Directory.GetFiles(GCAC_RutaReal, Mask, SearchOption.TopDirectoryOnly)
+
+                For Each GCAC_Archivo As String In GCAC_Archivos
+                    'Cehcar si el archi vo sobrepasa el limite establecido
+                    Dim GCAC_Archivo_Detalle As New FileInfo(GCAC_Archivo)
+
+                    ' A file is kept only when its length exceeds GAC_Maximo. Because GAC_Maximo
+                    ' is never negative, empty files fail that test whichever way
+                    ' ChkOmitirArchivos0Bytes is set. In the ElseIf, Checked = 0 is true when the
+                    ' box is unchecked.
+                    If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
+                        If GCAC_Archivo_Detalle.Length > 0 Then
+                            AgregarChecksum(GCAC_Archivo)
+                        End If
+                    ElseIf (ChkOmitirArchivos0Bytes.Checked = 0 And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
+                        'Ahora si solo contar los archivos mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
+                        AgregarChecksum(GCAC_Archivo)
+                    End If
+
+                    'Proceso: Cada carpeta, sus archivos coinciden con la mascara
+                Next
+
+                'Proceso: Verificar cada archivo coincide con el tamaño
+
+                'Luego generar chechsums a las carpetas de dentro
+                For Each GCAC_Carpeta_De_Carpeta As String In Subfolders
+                    GCAC_RutaVirtual = GCAC_Carpeta_De_Carpeta
+                    ' A subfolder that fails the write test gets a message instead, and its files
+                    ' are skipped.
+                    If ChecarPermisos(GCAC_RutaVirtual) = True Then
+                        ' Option_Level is passed where a SearchOption is expected. 0 is
+                        ' TopDirectoryOnly and 1 is AllDirectories.
+                        Dim GCAC_Archivos_de_Carpetas As String() = Directory.GetFiles(GCAC_Carpeta_De_Carpeta, Mask, Option_Level)
+
+                        For Each GCAC_GCAC_Archivo As String In GCAC_Archivos_de_Carpetas
+
+                            'Cehcar si el archi vo sobrepasa el limite establecido
+                            Dim GCAC_Archivo_Detalle As New FileInfo(GCAC_GCAC_Archivo)
+
+                            If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
+                                If GCAC_Archivo_Detalle.Length > 0 Then
+                                    AgregarChecksum(GCAC_GCAC_Archivo)
+                                End If
+                            ElseIf ((ChkOmitirArchivos0Bytes.Checked) = 0 And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
+                                'Ahora si solo contar los archivos mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
+                                AgregarChecksum(GCAC_GCAC_Archivo)
+                            End If
+
+
+                            'Proceso: Cada carpeta, sus archivos coinciden con la mascara
+                        Next
+                    Else
+                        TxtResultadosGCAC.Text &= "Imposible agregar Checksums en la carpeta '" & GCAC_RutaVirtual & "' por falta de permisos." & vbNewLine
+                    End If
+                Next
+            Else
+                'Si no hay subcarpetas, hacha palante!
+                Dim GCAC_Archivos_de_Carpetas As String() = Directory.GetFiles(GCAC_RutaReal, Mask, SearchOption.TopDirectoryOnly)
+
+                For Each GCAC_Archivo As String In GCAC_Archivos_de_Carpetas
+
+                    'Cehcar si el archi vo sobrepasa el limite establecido
+                    Dim GCAC_Archivo_Detalle As New FileInfo(GCAC_Archivo)
+
+                    If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
+                        If GCAC_Archivo_Detalle.Length > 0 Then
+                            AgregarChecksum(GCAC_Archivo)
+                        End If
+                    ElseIf ((ChkOmitirArchivos0Bytes.Checked) = 0 And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
+                        'Ahora si solo contar los archivos mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
+                        AgregarChecksum(GCAC_Archivo)
+                    End If
+
+                Next
+            End If
+
+        Catch ex_NoExiste As FileNotFoundException
+            'Si el archivo especificado (carpeta actual) no se encuentra, no hay nada que hacer
+            TxtResultadosGCAC.Text &= "El archivo o directorio '" & GCAC_RutaVirtual & "' no ha sido encontrado." & vbNewLine
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Moves the caret to the end so the newest lines are in view.
+    ''' </summary>
+    Private Sub ScrollTextBoxGCAC()
+        TxtResultadosGCAC.Select(TxtResultadosGCAC.Text.Length, 0)
+        TxtResultadosGCAC.ScrollToCaret()
+    End Sub
+#End Region
+
+#Region "Interfaz Grafica"
+    Private Sub BtnDetenerGCAC_Click(ByVal sender As Object, ByVal e As EventArgs)
+        CGAC.Abort()
+        BtnEscanearGCAC.Enabled = True
+        BtnExaminarGCAC.Enabled = True
+        GBChecksumsGCAC.Enabled = True
+        GBOpcionesGCAC.Enabled = True
+        PBContinuoGCAC.Visible = False
+        PBVacioGCAC.Visible = False
+        BtnDetenerGCAC.Enabled = False
+        ' The results box is cleared below, so exporting after a stop writes only the header and
+        ' footer lines.
+        BtnExportarGCAC.Enabled = True
+
+        'Codigo para limpiar los resultados de la pasada
+        TxtResultadosGCAC.ResetText()
+        ScrollTextBoxGCAC()
+    End Sub
+
+    Private Sub BtnEscanearGCAC_Click(ByVal sender As Object, ByVal e As EventArgs)
+        BtnEscanearGCAC.Enabled = False
+        BtnExaminarGCAC.Enabled = False
+
+        'Checar si el valor en NUD principal no sobrepasa la ram soportada por el sistema
+        'Esto esta basado en el numero de memoria de cada Byte... No tengo la capacidad
+        'para soportar mas de un Sistema :/
+        If NUDTamañoSuperior.Value > 2147483647 Then
+            ' Caps the value at Int32.MaxValue before it is converted below.
+            NUDTamañoSuperior.Value = 2147483647
+        End If
+
+        If ChkOmitirTamañoSuperior.Checked = True Then
+            ' The limit is in megabytes. For example, 5 becomes 5 * 1024 * 1024 = 5,242,880 bytes.
+            ' When the box is unchecked, GAC_Maximo keeps its previous value, which is 0 before
+            ' any limit has been set.
+            GAC_Maximo = CInt(NUDTamañoSuperior.Value * 1024 * 1024)
+        End If
+
+        ' Clears the previous run's results before the new thread starts adding lines.
+        TxtResultadosGCAC.Clear()
+        'Thread como en el hashgenerator para evitar que traque el programa...
+        CGAC = New Thread(AddressOf ThreadGenerarChecksumsArchivosCarpeta)
+        ' The scan runs on its own thread so the form keeps responding. CGAC is kept so the stop
+        ' button can reach it.
+        CGAC.Start()
+
+    End Sub
+
+    Private Sub ChkSoloArchivosPE_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If ChkSoloArchivosPE.Checked = True Then
+            ' The mask box is usable only while ChkSoloArchivosPE is checked.
+            TxtMascaraGCAC.Enabled = True
+            Exit Sub
+        End If
+        TxtMascaraGCAC.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' End stops the process at once, without raising the form's closing events.
+    ''' </summary>
+    Private Sub SalirToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalirToolStripMenuItem.Click
+        End
+    End Sub
+
+    Private Sub AcercaDeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeToolStripMenuItem.Click
+        FrmAcercaDe.ShowDialog()
+    End Sub
+
+    Private Sub BtnExportarGCAC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        'El nombre de archivo principal sera "HASHING_FileChecksumTool". Seguido del nombre de la carpeta donde se realizo la pasada
+        SaveFileDialog1.FileName = "HASHING_FileChecksumTool" & Path.GetFileName(TxtCarpetaGCAEC.Text) & ".txt"
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            Dim Log As String = SaveFileDialog1.FileName
+            ' The writer below opens in append mode. Without this delete, a new export would be
+            ' added after the old file's contents.
+            If IO.File.Exists(Log) Then
+                Kill(Log)
+            End If
+            Dim logfile As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(Log, True)
+            logfile.WriteLine("=== RESULTADOS EXTRAIDOS DE FILECHECKSUMTOOL ===")
+            logfile.WriteLine("")
+            logfile.WriteLine(TxtResultadosGCAC.Text)
+            logfile.WriteLine("")
+            logfile.WriteLine("=============================================")
+            logfile.WriteLine("Resultados exportados desde " & Me.Text & " el ")
+            logfile.WriteLine("Simplemente una herramienta utilizada para checar la integridad de archivos mediante checksums")
+            logfile.WriteLine("Creado por DorvoRa")
+            logfile.Close()
+        End If
+    End Sub
+
+#End Region
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+End Class
