@@ -268,16 +268,16 @@ Partial Public Class FrmPrincipal
             ' With the PE-only option, GetFiles runs once per extension. Results are appended
             ' grouped by extension in this order, ending with .exe, and the mask text box is not
             ' used.
-            GetFiles(".acm", opcion)
-            GetFiles(".ax", opcion)
-            GetFiles(".cpl", opcion)
-            GetFiles(".dll", opcion)
-            GetFiles(".drv", opcion)
-            GetFiles(".efi", opcion)
-            GetFiles(".exe", opcion)
+            GenerarChecksums(".acm", opcion)
+            GenerarChecksums(".ax", opcion)
+            GenerarChecksums(".cpl", opcion)
+            GenerarChecksums(".dll", opcion)
+            GenerarChecksums(".drv", opcion)
+            GenerarChecksums(".efi", opcion)
+            GenerarChecksums(".exe", opcion)
         Else
             ' Without the PE-only option, the mask text is passed exactly as typed.
-            GetFiles(TxtMascaraGCAC.Text, opcion)
+            GenerarChecksums(TxtMascaraGCAC.Text, opcion)
 
         End If
 

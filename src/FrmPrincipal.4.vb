@@ -55,11 +55,11 @@ Partial Public Class FrmPrincipal
                     ' box is unchecked.
                     If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
                         If GCAC_Archivo_Detalle.Length > 0 Then
-                            AgregarChecksum(GCAC_Archivo)
+                            listarArchivos(GCAC_Archivo)
                         End If
                     ElseIf (ChkOmitirArchivos0Bytes.Checked = 0 And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
                         'Ahora si solo contar los archivos mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
-                        AgregarChecksum(GCAC_Archivo)
+                        listarArchivos(GCAC_Archivo)
                     End If
 
                     'Proceso: Cada carpeta, sus archivos coinciden con la mascara
@@ -84,11 +84,11 @@ Partial Public Class FrmPrincipal
 
                             If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
                                 If GCAC_Archivo_Detalle.Length > 0 Then
-                                    AgregarChecksum(GCAC_GCAC_Archivo)
+                                    listarArchivos(GCAC_GCAC_Archivo)
                                 End If
                             ElseIf ((ChkOmitirArchivos0Bytes.Checked) = 0 And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
                                 'Ahora si solo contar los archivos mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
-                                AgregarChecksum(GCAC_GCAC_Archivo)
+                                listarArchivos(GCAC_GCAC_Archivo)
                             End If
 
 
@@ -109,11 +109,11 @@ Partial Public Class FrmPrincipal
 
                     If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
                         If GCAC_Archivo_Detalle.Length > 0 Then
-                            AgregarChecksum(GCAC_Archivo)
+                            listarArchivos(GCAC_Archivo)
                         End If
                     ElseIf ((ChkOmitirArchivos0Bytes.Checked) = 0 And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
                         'Ahora si solo contar los archivos mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
-                        AgregarChecksum(GCAC_Archivo)
+                        listarArchivos(GCAC_Archivo)
                     End If
 
                 Next
@@ -131,6 +131,11 @@ Partial Public Class FrmPrincipal
     Private Sub ScrollTextBoxGCAC()
         TxtResultadosGCAC.Select(TxtResultadosGCAC.Text.Length, 0)
         TxtResultadosGCAC.ScrollToCaret()
+    End Sub
+
+    Private Sub AddLineasArchivoGCAC()
+        TxtResultadosGCAC.Text &= vbCrLf
+        ScrollTextBoxGCAC()
     End Sub
 #End Region
 

@@ -15,6 +15,29 @@ Partial Public Class FrmPrincipal
     ''' </summary>
     Private ClsInterval As Integer = CInt(1000 * 60 * 60)
 
+    Private Const MD5 As String = "MD5"
+    Private Const SHA1 As String = "SHA1"
+    Private Const SHA256 As String = "SHA256"
+    Private Const SHA384 As String = "SHA384"
+    Private Const SHA512 As String = "SHA512"
+    Private Const EtiquetaMD5 As String = "MD5: "
+    Private Const EtiquetaSHA1 As String = "SHA1: "
+    Private Const EtiquetaSHA256 As String = "SHA256: "
+    Private Const EtiquetaSHA384 As String = "SHA384: "
+    Private Const EtiquetaSHA512 As String = "SHA512: "
+    Private Const MsgChecksumCorrecto As String = "El checksum es correcto"
+    Private Const MsgChecksumIncorrecto As String = "El checksum no es correcto"
+    Private Const MsgCompararChecksumCorrecto As String = "Los archivos son iguales"
+    Private Const MsgCompararChecksumIncorrecto As String = "Los archivos son diferentes"
+    Private Const MsgSelecionarDosArchivosComparar As String = "Seleccione los dos archivos a comparar"
+    Private Const MsgCheckumNoValidoMD5 As String = "El checksum MD5 debe tener 32 caracteres"
+    Private Const MsgCheckumNoValidoSHA1 As String = "El checksum SHA1 debe tener 40 caracteres"
+    Private Const MsgCheckumNoValidoSHA256 As String = "El checksum SHA256 debe tener 64 caracteres"
+    Private Const MsgCheckumNoValidoSHA384 As String = "El checksum SHA384 debe tener 96 caracteres"
+    Private Const MsgCheckumNoValidoSHA512 As String = "El checksum SHA512 debe tener 128 caracteres"
+    Private Const MsgActualmenteProcesando As String = "Actualmente procesando: ["
+    Private Const TxtChecksumVer_DefaultText As String = "Pegue aquí el checksum"
+
     Private components As System.ComponentModel.IContainer
     Friend WithEvents LblMensajeCMP As System.Windows.Forms.Label
     Friend WithEvents TabGenerarChecksumsCarpeta As System.Windows.Forms.TabPage
