@@ -106,7 +106,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtTamaño.BackColor = System.Drawing.Color.White
         Me.TxtTamaño.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!)
-        Me.TxtTamaño.Location = New System.Drawing.Point(1220, 1224)
+        Me.TxtTamaño.Location = New System.Drawing.Point(8, 56)
         Me.TxtTamaño.Name = "TxtTamaño"
         Me.TxtTamaño.ReadOnly = True
         Me.TxtTamaño.Size = New System.Drawing.Size(310, 23)
@@ -115,7 +115,7 @@ Partial Class FrmPrincipal
         'BtnExportarTxt
         '
         Me.BtnExportarTxt.Enabled = False
-        Me.BtnExportarTxt.Location = New System.Drawing.Point(1248, 1252)
+        Me.BtnExportarTxt.Location = New System.Drawing.Point(8, 344)
         Me.BtnExportarTxt.Name = "BtnExportarTxt"
         Me.BtnExportarTxt.Size = New System.Drawing.Size(200, 27)
         Me.BtnExportarTxt.TabIndex = 15
@@ -125,7 +125,7 @@ Partial Class FrmPrincipal
         'BtnExportarPortapapeles
         '
         Me.BtnExportarPortapapeles.Enabled = False
-        Me.BtnExportarPortapapeles.Location = New System.Drawing.Point(1276, 1280)
+        Me.BtnExportarPortapapeles.Location = New System.Drawing.Point(216, 344)
         Me.BtnExportarPortapapeles.Name = "BtnExportarPortapapeles"
         Me.BtnExportarPortapapeles.Size = New System.Drawing.Size(200, 27)
         Me.BtnExportarPortapapeles.TabIndex = 16
@@ -143,10 +143,10 @@ Partial Class FrmPrincipal
         Me.TabControl1.Controls.Add(Me.TabVerChecksumArchivo)
         Me.TabControl1.Controls.Add(Me.TabCompararArchivos)
         Me.TabControl1.Controls.Add(Me.TabGenerarChecksumsCarpeta)
-        Me.TabControl1.Location = New System.Drawing.Point(1300, 1304)
+        Me.TabControl1.Location = New System.Drawing.Point(0, 30)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.SelectedIndex = 0
-        Me.TabControl1.Size = New System.Drawing.Size(456, 418)
+        Me.TabControl1.Size = New System.Drawing.Size(560, 560)
         Me.TabControl1.TabIndex = 0
         '
         'TabGenChecksumArchivo
@@ -171,7 +171,7 @@ Partial Class FrmPrincipal
         Me.TabGenChecksumArchivo.Controls.Add(Me.BtnExaminarGen)
         Me.TabGenChecksumArchivo.Controls.Add(Me.TxtRutaArchivoGen)
         Me.TabGenChecksumArchivo.Controls.Add(Me.TxtTamaño)
-        Me.TabGenChecksumArchivo.Location = New System.Drawing.Point(1324, 1328)
+        Me.TabGenChecksumArchivo.Location = New System.Drawing.Point(4, 22)
         Me.TabGenChecksumArchivo.Name = "TabGenChecksumArchivo"
         Me.TabGenChecksumArchivo.Padding = New System.Windows.Forms.Padding(3)
         Me.TabGenChecksumArchivo.Size = New System.Drawing.Size(448, 392)
@@ -182,7 +182,7 @@ Partial Class FrmPrincipal
         'PBChecksumVacioGen
         '
         Me.PBChecksumVacioGen.Enabled = False
-        Me.PBChecksumVacioGen.Location = New System.Drawing.Point(1356, 1360)
+        Me.PBChecksumVacioGen.Location = New System.Drawing.Point(8, 312)
         Me.PBChecksumVacioGen.MarqueeAnimationSpeed = 0
         Me.PBChecksumVacioGen.Name = "PBChecksumVacioGen"
         Me.PBChecksumVacioGen.Size = New System.Drawing.Size(400, 23)
@@ -191,7 +191,7 @@ Partial Class FrmPrincipal
         'PBChecksumContinuoGen
         '
         Me.PBChecksumContinuoGen.Enabled = False
-        Me.PBChecksumContinuoGen.Location = New System.Drawing.Point(1384, 1388)
+        Me.PBChecksumContinuoGen.Location = New System.Drawing.Point(8, 312)
         Me.PBChecksumContinuoGen.MarqueeAnimationSpeed = 0
         Me.PBChecksumContinuoGen.Name = "PBChecksumContinuoGen"
         Me.PBChecksumContinuoGen.Size = New System.Drawing.Size(400, 23)
@@ -203,7 +203,7 @@ Partial Class FrmPrincipal
         Me.ChkSHA256.AutoSize = False
         Me.ChkSHA256.Checked = True
         Me.ChkSHA256.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkSHA256.Location = New System.Drawing.Point(1424, 1428)
+        Me.ChkSHA256.Location = New System.Drawing.Point(8, 174)
         Me.ChkSHA256.Name = "ChkSHA256"
         Me.ChkSHA256.Size = New System.Drawing.Size(168, 27)
         Me.ChkSHA256.TabIndex = 1
@@ -214,7 +214,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtSHA512.BackColor = System.Drawing.Color.White
         Me.TxtSHA512.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
-        Me.TxtSHA512.Location = New System.Drawing.Point(1452, 1456)
+        Me.TxtSHA512.Location = New System.Drawing.Point(184, 238)
         Me.TxtSHA512.Name = "TxtSHA512"
         Me.TxtSHA512.ReadOnly = True
         Me.TxtSHA512.Size = New System.Drawing.Size(308, 26)
@@ -225,7 +225,7 @@ Partial Class FrmPrincipal
         Me.ChkSHA512.AutoSize = False
         Me.ChkSHA512.Checked = True
         Me.ChkSHA512.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkSHA512.Location = New System.Drawing.Point(1488, 1492)
+        Me.ChkSHA512.Location = New System.Drawing.Point(8, 238)
         Me.ChkSHA512.Name = "ChkSHA512"
         Me.ChkSHA512.Size = New System.Drawing.Size(168, 27)
         Me.ChkSHA512.TabIndex = 5
@@ -236,7 +236,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtSHA384.BackColor = System.Drawing.Color.White
         Me.TxtSHA384.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
-        Me.TxtSHA384.Location = New System.Drawing.Point(1516, 1520)
+        Me.TxtSHA384.Location = New System.Drawing.Point(184, 206)
         Me.TxtSHA384.Name = "TxtSHA384"
         Me.TxtSHA384.ReadOnly = True
         Me.TxtSHA384.Size = New System.Drawing.Size(308, 26)
@@ -247,7 +247,7 @@ Partial Class FrmPrincipal
         Me.ChkSHA384.AutoSize = False
         Me.ChkSHA384.Checked = True
         Me.ChkSHA384.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkSHA384.Location = New System.Drawing.Point(1552, 1556)
+        Me.ChkSHA384.Location = New System.Drawing.Point(8, 206)
         Me.ChkSHA384.Name = "ChkSHA384"
         Me.ChkSHA384.Size = New System.Drawing.Size(168, 27)
         Me.ChkSHA384.TabIndex = 4
@@ -258,7 +258,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtSHA256.BackColor = System.Drawing.Color.White
         Me.TxtSHA256.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
-        Me.TxtSHA256.Location = New System.Drawing.Point(1580, 1584)
+        Me.TxtSHA256.Location = New System.Drawing.Point(184, 174)
         Me.TxtSHA256.Name = "TxtSHA256"
         Me.TxtSHA256.ReadOnly = True
         Me.TxtSHA256.Size = New System.Drawing.Size(308, 26)
@@ -268,7 +268,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtSHA1.BackColor = System.Drawing.Color.White
         Me.TxtSHA1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
-        Me.TxtSHA1.Location = New System.Drawing.Point(1608, 1612)
+        Me.TxtSHA1.Location = New System.Drawing.Point(184, 142)
         Me.TxtSHA1.Name = "TxtSHA1"
         Me.TxtSHA1.ReadOnly = True
         Me.TxtSHA1.Size = New System.Drawing.Size(308, 26)
@@ -279,7 +279,7 @@ Partial Class FrmPrincipal
         Me.ChkSHA1.AutoSize = False
         Me.ChkSHA1.Checked = True
         Me.ChkSHA1.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkSHA1.Location = New System.Drawing.Point(1644, 1648)
+        Me.ChkSHA1.Location = New System.Drawing.Point(8, 142)
         Me.ChkSHA1.Name = "ChkSHA1"
         Me.ChkSHA1.Size = New System.Drawing.Size(168, 27)
         Me.ChkSHA1.TabIndex = 3
@@ -290,7 +290,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtMD5.BackColor = System.Drawing.Color.White
         Me.TxtMD5.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
-        Me.TxtMD5.Location = New System.Drawing.Point(1672, 1676)
+        Me.TxtMD5.Location = New System.Drawing.Point(184, 110)
         Me.TxtMD5.Name = "TxtMD5"
         Me.TxtMD5.ReadOnly = True
         Me.TxtMD5.Size = New System.Drawing.Size(308, 26)
@@ -301,7 +301,7 @@ Partial Class FrmPrincipal
         Me.ChkMD5.AutoSize = False
         Me.ChkMD5.Checked = True
         Me.ChkMD5.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkMD5.Location = New System.Drawing.Point(1708, 1712)
+        Me.ChkMD5.Location = New System.Drawing.Point(8, 110)
         Me.ChkMD5.Name = "ChkMD5"
         Me.ChkMD5.Size = New System.Drawing.Size(168, 27)
         Me.ChkMD5.TabIndex = 2
@@ -311,7 +311,7 @@ Partial Class FrmPrincipal
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(1736, 1740)
+        Me.Label4.Location = New System.Drawing.Point(8, 92)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(60, 13)
         Me.Label4.TabIndex = 27
@@ -320,7 +320,7 @@ Partial Class FrmPrincipal
         'BtnCalcularChecksums
         '
         Me.BtnCalcularChecksums.Enabled = False
-        Me.BtnCalcularChecksums.Location = New System.Drawing.Point(1760, 1764)
+        Me.BtnCalcularChecksums.Location = New System.Drawing.Point(8, 276)
         Me.BtnCalcularChecksums.Name = "BtnCalcularChecksums"
         Me.BtnCalcularChecksums.Size = New System.Drawing.Size(192, 27)
         Me.BtnCalcularChecksums.TabIndex = 8
@@ -330,7 +330,7 @@ Partial Class FrmPrincipal
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(1788, 1792)
+        Me.Label5.Location = New System.Drawing.Point(8, 8)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(86, 13)
         Me.Label5.TabIndex = 26
@@ -338,7 +338,7 @@ Partial Class FrmPrincipal
         '
         'BtnExaminarGen
         '
-        Me.BtnExaminarGen.Location = New System.Drawing.Point(1808, 1812)
+        Me.BtnExaminarGen.Location = New System.Drawing.Point(400, 24)
         Me.BtnExaminarGen.Name = "BtnExaminarGen"
         Me.BtnExaminarGen.Size = New System.Drawing.Size(112, 27)
         Me.BtnExaminarGen.TabIndex = 0
@@ -349,7 +349,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtRutaArchivoGen.BackColor = System.Drawing.Color.White
         Me.TxtRutaArchivoGen.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TxtRutaArchivoGen.Location = New System.Drawing.Point(1848, 1852)
+        Me.TxtRutaArchivoGen.Location = New System.Drawing.Point(8, 26)
         Me.TxtRutaArchivoGen.Name = "TxtRutaArchivoGen"
         Me.TxtRutaArchivoGen.ReadOnly = True
         Me.TxtRutaArchivoGen.Size = New System.Drawing.Size(384, 23)
@@ -368,7 +368,7 @@ Partial Class FrmPrincipal
         Me.TabVerChecksumArchivo.Controls.Add(Me.BtnExaminarVer)
         Me.TabVerChecksumArchivo.Controls.Add(Me.TxtRutaArchivoVer)
         Me.TabVerChecksumArchivo.Controls.Add(Me.PBChecksumContinuoVer)
-        Me.TabVerChecksumArchivo.Location = New System.Drawing.Point(1872, 1876)
+        Me.TabVerChecksumArchivo.Location = New System.Drawing.Point(4, 22)
         Me.TabVerChecksumArchivo.Name = "TabVerChecksumArchivo"
         Me.TabVerChecksumArchivo.Padding = New System.Windows.Forms.Padding(3)
         Me.TabVerChecksumArchivo.Size = New System.Drawing.Size(448, 392)
@@ -379,7 +379,7 @@ Partial Class FrmPrincipal
         'BtnVerificar
         '
         Me.BtnVerificar.Enabled = False
-        Me.BtnVerificar.Location = New System.Drawing.Point(1904, 1908)
+        Me.BtnVerificar.Location = New System.Drawing.Point(8, 148)
         Me.BtnVerificar.Name = "BtnVerificar"
         Me.BtnVerificar.Size = New System.Drawing.Size(128, 27)
         Me.BtnVerificar.TabIndex = 5
@@ -389,7 +389,7 @@ Partial Class FrmPrincipal
         'LblMensajeVer
         '
         Me.LblMensajeVer.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LblMensajeVer.Location = New System.Drawing.Point(1944, 1948)
+        Me.LblMensajeVer.Location = New System.Drawing.Point(8, 216)
         Me.LblMensajeVer.Name = "LblMensajeVer"
         Me.LblMensajeVer.Size = New System.Drawing.Size(384, 23)
         Me.LblMensajeVer.TabIndex = 48
@@ -397,7 +397,7 @@ Partial Class FrmPrincipal
         'BtnPegarVer
         '
         Me.BtnPegarVer.Enabled = False
-        Me.BtnPegarVer.Location = New System.Drawing.Point(1968, 1972)
+        Me.BtnPegarVer.Location = New System.Drawing.Point(325, 62)
         Me.BtnPegarVer.Name = "BtnPegarVer"
         Me.BtnPegarVer.Size = New System.Drawing.Size(96, 27)
         Me.BtnPegarVer.TabIndex = 2
@@ -407,7 +407,7 @@ Partial Class FrmPrincipal
         'PBChecksumVacioVer
         '
         Me.PBChecksumVacioVer.Enabled = False
-        Me.PBChecksumVacioVer.Location = New System.Drawing.Point(1996, 2000)
+        Me.PBChecksumVacioVer.Location = New System.Drawing.Point(8, 184)
         Me.PBChecksumVacioVer.MarqueeAnimationSpeed = 0
         Me.PBChecksumVacioVer.Name = "PBChecksumVacioVer"
         Me.PBChecksumVacioVer.Size = New System.Drawing.Size(400, 23)
@@ -417,7 +417,7 @@ Partial Class FrmPrincipal
         '
         Me.CmbChecksumsVer.FormattingEnabled = True
         Me.CmbChecksumsVer.Items.AddRange(New Object() {"MD5", "SHA1", "SHA256", "SHA384", "SHA512"})
-        Me.CmbChecksumsVer.Location = New System.Drawing.Point(2048, 2052)
+        Me.CmbChecksumsVer.Location = New System.Drawing.Point(8, 118)
         Me.CmbChecksumsVer.Name = "CmbChecksumsVer"
         Me.CmbChecksumsVer.Size = New System.Drawing.Size(120, 21)
         Me.CmbChecksumsVer.TabIndex = 4
@@ -426,7 +426,7 @@ Partial Class FrmPrincipal
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(2072, 2076)
+        Me.Label2.Location = New System.Drawing.Point(8, 100)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(55, 13)
         Me.Label2.TabIndex = 46
@@ -436,7 +436,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtChecksumVer.BackColor = System.Drawing.Color.White
         Me.TxtChecksumVer.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TxtChecksumVer.Location = New System.Drawing.Point(2108, 2112)
+        Me.TxtChecksumVer.Location = New System.Drawing.Point(8, 64)
         Me.TxtChecksumVer.Name = "TxtChecksumVer"
         Me.TxtChecksumVer.Size = New System.Drawing.Size(309, 23)
         Me.TxtChecksumVer.TabIndex = 3
@@ -445,7 +445,7 @@ Partial Class FrmPrincipal
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(2132, 2136)
+        Me.Label1.Location = New System.Drawing.Point(8, 46)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(51, 13)
         Me.Label1.TabIndex = 44
@@ -453,7 +453,7 @@ Partial Class FrmPrincipal
         '
         'BtnExaminarVer
         '
-        Me.BtnExaminarVer.Location = New System.Drawing.Point(2152, 2156)
+        Me.BtnExaminarVer.Location = New System.Drawing.Point(400, 8)
         Me.BtnExaminarVer.Name = "BtnExaminarVer"
         Me.BtnExaminarVer.Size = New System.Drawing.Size(112, 27)
         Me.BtnExaminarVer.TabIndex = 0
@@ -464,7 +464,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtRutaArchivoVer.BackColor = System.Drawing.Color.White
         Me.TxtRutaArchivoVer.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TxtRutaArchivoVer.Location = New System.Drawing.Point(2192, 2196)
+        Me.TxtRutaArchivoVer.Location = New System.Drawing.Point(8, 10)
         Me.TxtRutaArchivoVer.Name = "TxtRutaArchivoVer"
         Me.TxtRutaArchivoVer.ReadOnly = True
         Me.TxtRutaArchivoVer.Size = New System.Drawing.Size(384, 23)
@@ -473,7 +473,7 @@ Partial Class FrmPrincipal
         'PBChecksumContinuoVer
         '
         Me.PBChecksumContinuoVer.Enabled = False
-        Me.PBChecksumContinuoVer.Location = New System.Drawing.Point(2220, 2224)
+        Me.PBChecksumContinuoVer.Location = New System.Drawing.Point(8, 184)
         Me.PBChecksumContinuoVer.MarqueeAnimationSpeed = 0
         Me.PBChecksumContinuoVer.Name = "PBChecksumContinuoVer"
         Me.PBChecksumContinuoVer.Size = New System.Drawing.Size(400, 23)
@@ -494,7 +494,7 @@ Partial Class FrmPrincipal
         Me.TabCompararArchivos.Controls.Add(Me.Label3)
         Me.TabCompararArchivos.Controls.Add(Me.BtnExaminar1CMP)
         Me.TabCompararArchivos.Controls.Add(Me.TxtArchivo1CMP)
-        Me.TabCompararArchivos.Location = New System.Drawing.Point(2248, 2252)
+        Me.TabCompararArchivos.Location = New System.Drawing.Point(4, 22)
         Me.TabCompararArchivos.Name = "TabCompararArchivos"
         Me.TabCompararArchivos.Size = New System.Drawing.Size(448, 392)
         Me.TabCompararArchivos.TabIndex = 3
@@ -505,7 +505,7 @@ Partial Class FrmPrincipal
         'LblMensajeCMP
         '
         Me.LblMensajeCMP.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LblMensajeCMP.Location = New System.Drawing.Point(2288, 2292)
+        Me.LblMensajeCMP.Location = New System.Drawing.Point(8, 230)
         Me.LblMensajeCMP.Name = "LblMensajeCMP"
         Me.LblMensajeCMP.Size = New System.Drawing.Size(384, 35)
         Me.LblMensajeCMP.TabIndex = 48
@@ -514,7 +514,7 @@ Partial Class FrmPrincipal
         '
         Me.Label7.AutoSize = True
         Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label7.Location = New System.Drawing.Point(2328, 2332)
+        Me.Label7.Location = New System.Drawing.Point(8, 116)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(56, 20)
         Me.Label7.TabIndex = 47
@@ -523,7 +523,7 @@ Partial Class FrmPrincipal
         'BtnCompararArchivos
         '
         Me.BtnCompararArchivos.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BtnCompararArchivos.Location = New System.Drawing.Point(2364, 2368)
+        Me.BtnCompararArchivos.Location = New System.Drawing.Point(8, 150)
         Me.BtnCompararArchivos.Name = "BtnCompararArchivos"
         Me.BtnCompararArchivos.Size = New System.Drawing.Size(448, 38)
         Me.BtnCompararArchivos.TabIndex = 3
@@ -535,16 +535,16 @@ Partial Class FrmPrincipal
         Me.CmbChecksumCMP.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.CmbChecksumCMP.FormattingEnabled = True
         Me.CmbChecksumCMP.Items.AddRange(New Object() {"MD5", "SHA1", "SHA256", "SHA384", "SHA512"})
-        Me.CmbChecksumCMP.Location = New System.Drawing.Point(2420, 2424)
+        Me.CmbChecksumCMP.Location = New System.Drawing.Point(80, 112)
         Me.CmbChecksumCMP.Name = "CmbChecksumCMP"
-        Me.CmbChecksumCMP.Size = New System.Drawing.Size(8, 28)
+        Me.CmbChecksumCMP.Size = New System.Drawing.Size(120, 28)
         Me.CmbChecksumCMP.TabIndex = 2
         Me.CmbChecksumCMP.Text = "MD5"
         '
         'PBVacioComparar
         '
         Me.PBVacioComparar.Enabled = False
-        Me.PBVacioComparar.Location = New System.Drawing.Point(2444, 2448)
+        Me.PBVacioComparar.Location = New System.Drawing.Point(8, 198)
         Me.PBVacioComparar.MarqueeAnimationSpeed = 0
         Me.PBVacioComparar.Name = "PBVacioComparar"
         Me.PBVacioComparar.Size = New System.Drawing.Size(400, 23)
@@ -553,7 +553,7 @@ Partial Class FrmPrincipal
         'PBContinuoComparar
         '
         Me.PBContinuoComparar.Enabled = False
-        Me.PBContinuoComparar.Location = New System.Drawing.Point(2472, 2476)
+        Me.PBContinuoComparar.Location = New System.Drawing.Point(8, 198)
         Me.PBContinuoComparar.MarqueeAnimationSpeed = 0
         Me.PBContinuoComparar.Name = "PBContinuoComparar"
         Me.PBContinuoComparar.Size = New System.Drawing.Size(400, 23)
@@ -563,7 +563,7 @@ Partial Class FrmPrincipal
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(2504, 2508)
+        Me.Label6.Location = New System.Drawing.Point(8, 60)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(79, 13)
         Me.Label6.TabIndex = 44
@@ -571,7 +571,7 @@ Partial Class FrmPrincipal
         '
         'BtnExaminar2CMP
         '
-        Me.BtnExaminar2CMP.Location = New System.Drawing.Point(2524, 2528)
+        Me.BtnExaminar2CMP.Location = New System.Drawing.Point(400, 76)
         Me.BtnExaminar2CMP.Name = "BtnExaminar2CMP"
         Me.BtnExaminar2CMP.Size = New System.Drawing.Size(112, 27)
         Me.BtnExaminar2CMP.TabIndex = 1
@@ -582,7 +582,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtArchivo2CMP.BackColor = System.Drawing.Color.White
         Me.TxtArchivo2CMP.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TxtArchivo2CMP.Location = New System.Drawing.Point(2564, 2568)
+        Me.TxtArchivo2CMP.Location = New System.Drawing.Point(8, 78)
         Me.TxtArchivo2CMP.Name = "TxtArchivo2CMP"
         Me.TxtArchivo2CMP.ReadOnly = True
         Me.TxtArchivo2CMP.Size = New System.Drawing.Size(384, 23)
@@ -591,7 +591,7 @@ Partial Class FrmPrincipal
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(2592, 2596)
+        Me.Label3.Location = New System.Drawing.Point(8, 8)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(70, 13)
         Me.Label3.TabIndex = 43
@@ -599,7 +599,7 @@ Partial Class FrmPrincipal
         '
         'BtnExaminar1CMP
         '
-        Me.BtnExaminar1CMP.Location = New System.Drawing.Point(2612, 2616)
+        Me.BtnExaminar1CMP.Location = New System.Drawing.Point(400, 24)
         Me.BtnExaminar1CMP.Name = "BtnExaminar1CMP"
         Me.BtnExaminar1CMP.Size = New System.Drawing.Size(112, 27)
         Me.BtnExaminar1CMP.TabIndex = 0
@@ -610,7 +610,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtArchivo1CMP.BackColor = System.Drawing.Color.White
         Me.TxtArchivo1CMP.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TxtArchivo1CMP.Location = New System.Drawing.Point(2652, 2656)
+        Me.TxtArchivo1CMP.Location = New System.Drawing.Point(8, 26)
         Me.TxtArchivo1CMP.Name = "TxtArchivo1CMP"
         Me.TxtArchivo1CMP.ReadOnly = True
         Me.TxtArchivo1CMP.Size = New System.Drawing.Size(384, 23)
@@ -629,7 +629,7 @@ Partial Class FrmPrincipal
         Me.TabGenerarChecksumsCarpeta.Controls.Add(Me.Label8)
         Me.TabGenerarChecksumsCarpeta.Controls.Add(Me.BtnExaminarGCAC)
         Me.TabGenerarChecksumsCarpeta.Controls.Add(Me.TxtCarpetaGCAEC)
-        Me.TabGenerarChecksumsCarpeta.Location = New System.Drawing.Point(2676, 2680)
+        Me.TabGenerarChecksumsCarpeta.Location = New System.Drawing.Point(4, 22)
         Me.TabGenerarChecksumsCarpeta.Name = "TabGenerarChecksumsCarpeta"
         Me.TabGenerarChecksumsCarpeta.Size = New System.Drawing.Size(448, 392)
         Me.TabGenerarChecksumsCarpeta.TabIndex = 4
@@ -639,7 +639,7 @@ Partial Class FrmPrincipal
         'PBVacioGCAC
         '
         Me.PBVacioGCAC.Enabled = False
-        Me.PBVacioGCAC.Location = New System.Drawing.Point(2704, 2708)
+        Me.PBVacioGCAC.Location = New System.Drawing.Point(8, 256)
         Me.PBVacioGCAC.MarqueeAnimationSpeed = 0
         Me.PBVacioGCAC.Name = "PBVacioGCAC"
         Me.PBVacioGCAC.Size = New System.Drawing.Size(400, 23)
@@ -648,7 +648,7 @@ Partial Class FrmPrincipal
         'PBContinuoGCAC
         '
         Me.PBContinuoGCAC.Enabled = False
-        Me.PBContinuoGCAC.Location = New System.Drawing.Point(2732, 2736)
+        Me.PBContinuoGCAC.Location = New System.Drawing.Point(8, 256)
         Me.PBContinuoGCAC.MarqueeAnimationSpeed = 0
         Me.PBContinuoGCAC.Name = "PBContinuoGCAC"
         Me.PBContinuoGCAC.Size = New System.Drawing.Size(400, 23)
@@ -658,7 +658,7 @@ Partial Class FrmPrincipal
         'BtnExportarGCAC
         '
         Me.BtnExportarGCAC.Enabled = False
-        Me.BtnExportarGCAC.Location = New System.Drawing.Point(2764, 2768)
+        Me.BtnExportarGCAC.Location = New System.Drawing.Point(8, 496)
         Me.BtnExportarGCAC.Name = "BtnExportarGCAC"
         Me.BtnExportarGCAC.Size = New System.Drawing.Size(144, 28)
         Me.BtnExportarGCAC.TabIndex = 43
@@ -668,7 +668,7 @@ Partial Class FrmPrincipal
         'BtnDetenerGCAC
         '
         Me.BtnDetenerGCAC.Enabled = False
-        Me.BtnDetenerGCAC.Location = New System.Drawing.Point(2792, 2796)
+        Me.BtnDetenerGCAC.Location = New System.Drawing.Point(144, 220)
         Me.BtnDetenerGCAC.Name = "BtnDetenerGCAC"
         Me.BtnDetenerGCAC.Size = New System.Drawing.Size(80, 28)
         Me.BtnDetenerGCAC.TabIndex = 42
@@ -677,7 +677,7 @@ Partial Class FrmPrincipal
         '
         'BtnEscanearGCAC
         '
-        Me.BtnEscanearGCAC.Location = New System.Drawing.Point(2816, 2820)
+        Me.BtnEscanearGCAC.Location = New System.Drawing.Point(8, 220)
         Me.BtnEscanearGCAC.Name = "BtnEscanearGCAC"
         Me.BtnEscanearGCAC.Size = New System.Drawing.Size(128, 28)
         Me.BtnEscanearGCAC.TabIndex = 39
@@ -687,7 +687,7 @@ Partial Class FrmPrincipal
         'TxtResultadosGCAC
         '
         Me.TxtResultadosGCAC.BackColor = System.Drawing.Color.White
-        Me.TxtResultadosGCAC.Location = New System.Drawing.Point(2840, 2844)
+        Me.TxtResultadosGCAC.Location = New System.Drawing.Point(8, 288)
         Me.TxtResultadosGCAC.Multiline = True
         Me.TxtResultadosGCAC.Name = "TxtResultadosGCAC"
         Me.TxtResultadosGCAC.ReadOnly = True
@@ -702,7 +702,7 @@ Partial Class FrmPrincipal
         Me.GBChecksumsGCAC.Controls.Add(Me.ChkSHA256GCAC)
         Me.GBChecksumsGCAC.Controls.Add(Me.ChkSHA1GCAC)
         Me.GBChecksumsGCAC.Controls.Add(Me.ChkMD5GCAC)
-        Me.GBChecksumsGCAC.Location = New System.Drawing.Point(2872, 2876)
+        Me.GBChecksumsGCAC.Location = New System.Drawing.Point(8, 60)
         Me.GBChecksumsGCAC.Name = "GBChecksumsGCAC"
         Me.GBChecksumsGCAC.Size = New System.Drawing.Size(128, 128)
         Me.GBChecksumsGCAC.TabIndex = 38
@@ -714,7 +714,7 @@ Partial Class FrmPrincipal
         Me.ChkSHA512GCAC.AutoSize = True
         Me.ChkSHA512GCAC.Checked = True
         Me.ChkSHA512GCAC.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkSHA512GCAC.Location = New System.Drawing.Point(2908, 2912)
+        Me.ChkSHA512GCAC.Location = New System.Drawing.Point(8, 100)
         Me.ChkSHA512GCAC.Name = "ChkSHA512GCAC"
         Me.ChkSHA512GCAC.Size = New System.Drawing.Size(66, 17)
         Me.ChkSHA512GCAC.TabIndex = 5
@@ -726,7 +726,7 @@ Partial Class FrmPrincipal
         Me.ChkSHA384GCAC.AutoSize = True
         Me.ChkSHA384GCAC.Checked = True
         Me.ChkSHA384GCAC.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkSHA384GCAC.Location = New System.Drawing.Point(2944, 2948)
+        Me.ChkSHA384GCAC.Location = New System.Drawing.Point(8, 80)
         Me.ChkSHA384GCAC.Name = "ChkSHA384GCAC"
         Me.ChkSHA384GCAC.Size = New System.Drawing.Size(66, 17)
         Me.ChkSHA384GCAC.TabIndex = 4
@@ -738,7 +738,7 @@ Partial Class FrmPrincipal
         Me.ChkSHA256GCAC.AutoSize = True
         Me.ChkSHA256GCAC.Checked = True
         Me.ChkSHA256GCAC.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkSHA256GCAC.Location = New System.Drawing.Point(2980, 2984)
+        Me.ChkSHA256GCAC.Location = New System.Drawing.Point(8, 60)
         Me.ChkSHA256GCAC.Name = "ChkSHA256GCAC"
         Me.ChkSHA256GCAC.Size = New System.Drawing.Size(66, 17)
         Me.ChkSHA256GCAC.TabIndex = 3
@@ -750,7 +750,7 @@ Partial Class FrmPrincipal
         Me.ChkSHA1GCAC.AutoSize = True
         Me.ChkSHA1GCAC.Checked = True
         Me.ChkSHA1GCAC.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkSHA1GCAC.Location = New System.Drawing.Point(3016, 3020)
+        Me.ChkSHA1GCAC.Location = New System.Drawing.Point(8, 40)
         Me.ChkSHA1GCAC.Name = "ChkSHA1GCAC"
         Me.ChkSHA1GCAC.Size = New System.Drawing.Size(54, 17)
         Me.ChkSHA1GCAC.TabIndex = 2
@@ -762,7 +762,7 @@ Partial Class FrmPrincipal
         Me.ChkMD5GCAC.AutoSize = True
         Me.ChkMD5GCAC.Checked = True
         Me.ChkMD5GCAC.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkMD5GCAC.Location = New System.Drawing.Point(3052, 3056)
+        Me.ChkMD5GCAC.Location = New System.Drawing.Point(8, 20)
         Me.ChkMD5GCAC.Name = "ChkMD5GCAC"
         Me.ChkMD5GCAC.Size = New System.Drawing.Size(50, 17)
         Me.ChkMD5GCAC.TabIndex = 1
@@ -779,9 +779,9 @@ Partial Class FrmPrincipal
         Me.GBOpcionesGCAC.Controls.Add(Me.ChkOmitirArchivos0Bytes)
         Me.GBOpcionesGCAC.Controls.Add(Me.ChkSoloArchivosPE)
         Me.GBOpcionesGCAC.Controls.Add(Me.ChkEscanearRecursivamente)
-        Me.GBOpcionesGCAC.Location = New System.Drawing.Point(3076, 3080)
+        Me.GBOpcionesGCAC.Location = New System.Drawing.Point(144, 60)
         Me.GBOpcionesGCAC.Name = "GBOpcionesGCAC"
-        Me.GBOpcionesGCAC.Size = New System.Drawing.Size(296, 128)
+        Me.GBOpcionesGCAC.Size = New System.Drawing.Size(400, 152)
         Me.GBOpcionesGCAC.TabIndex = 37
         Me.GBOpcionesGCAC.TabStop = False
         Me.GBOpcionesGCAC.Text = "Opciones"
@@ -789,7 +789,7 @@ Partial Class FrmPrincipal
         'TxtMascaraGCAC
         '
         Me.TxtMascaraGCAC.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
-        Me.TxtMascaraGCAC.Location = New System.Drawing.Point(3104, 3108)
+        Me.TxtMascaraGCAC.Location = New System.Drawing.Point(8, 118)
         Me.TxtMascaraGCAC.Name = "TxtMascaraGCAC"
         Me.TxtMascaraGCAC.Size = New System.Drawing.Size(176, 26)
         Me.TxtMascaraGCAC.TabIndex = 41
@@ -798,7 +798,7 @@ Partial Class FrmPrincipal
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(3128, 3132)
+        Me.Label10.Location = New System.Drawing.Point(8, 100)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(268, 13)
         Me.Label10.TabIndex = 40
@@ -808,7 +808,7 @@ Partial Class FrmPrincipal
         '
         Me.Label9.AutoSize = True
         Me.Label9.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
-        Me.Label9.Location = New System.Drawing.Point(3156, 3160)
+        Me.Label9.Location = New System.Drawing.Point(8, 68)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(172, 20)
         Me.Label9.TabIndex = 39
@@ -817,7 +817,7 @@ Partial Class FrmPrincipal
         'NUDTamañoSuperior
         '
         Me.NUDTamañoSuperior.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
-        Me.NUDTamañoSuperior.Location = New System.Drawing.Point(3180, 3184)
+        Me.NUDTamañoSuperior.Location = New System.Drawing.Point(200, 66)
         Me.NUDTamañoSuperior.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
         Me.NUDTamañoSuperior.Name = "NUDTamañoSuperior"
         Me.NUDTamañoSuperior.Size = New System.Drawing.Size(192, 26)
@@ -829,7 +829,7 @@ Partial Class FrmPrincipal
         Me.ChkOmitirTamañoSuperior.AutoSize = True
         Me.ChkOmitirTamañoSuperior.Checked = True
         Me.ChkOmitirTamañoSuperior.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkOmitirTamañoSuperior.Location = New System.Drawing.Point(3236, 3240)
+        Me.ChkOmitirTamañoSuperior.Location = New System.Drawing.Point(200, 42)
         Me.ChkOmitirTamañoSuperior.Name = "ChkOmitirTamañoSuperior"
         Me.ChkOmitirTamañoSuperior.Size = New System.Drawing.Size(103, 17)
         Me.ChkOmitirTamañoSuperior.TabIndex = 3
@@ -841,7 +841,7 @@ Partial Class FrmPrincipal
         Me.ChkOmitirArchivos0Bytes.AutoSize = True
         Me.ChkOmitirArchivos0Bytes.Checked = True
         Me.ChkOmitirArchivos0Bytes.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkOmitirArchivos0Bytes.Location = New System.Drawing.Point(3272, 3276)
+        Me.ChkOmitirArchivos0Bytes.Location = New System.Drawing.Point(8, 42)
         Me.ChkOmitirArchivos0Bytes.Name = "ChkOmitirArchivos0Bytes"
         Me.ChkOmitirArchivos0Bytes.Size = New System.Drawing.Size(120, 17)
         Me.ChkOmitirArchivos0Bytes.TabIndex = 2
@@ -851,7 +851,7 @@ Partial Class FrmPrincipal
         'ChkSoloArchivosPE
         '
         Me.ChkSoloArchivosPE.AutoSize = True
-        Me.ChkSoloArchivosPE.Location = New System.Drawing.Point(3300, 3304)
+        Me.ChkSoloArchivosPE.Location = New System.Drawing.Point(200, 20)
         Me.ChkSoloArchivosPE.Name = "ChkSoloArchivosPE"
         Me.ChkSoloArchivosPE.Size = New System.Drawing.Size(159, 17)
         Me.ChkSoloArchivosPE.TabIndex = 1
@@ -863,7 +863,7 @@ Partial Class FrmPrincipal
         Me.ChkEscanearRecursivamente.AutoSize = True
         Me.ChkEscanearRecursivamente.Checked = True
         Me.ChkEscanearRecursivamente.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ChkEscanearRecursivamente.Location = New System.Drawing.Point(3336, 3340)
+        Me.ChkEscanearRecursivamente.Location = New System.Drawing.Point(8, 20)
         Me.ChkEscanearRecursivamente.Name = "ChkEscanearRecursivamente"
         Me.ChkEscanearRecursivamente.Size = New System.Drawing.Size(140, 17)
         Me.ChkEscanearRecursivamente.TabIndex = 0
@@ -873,7 +873,7 @@ Partial Class FrmPrincipal
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(3364, 3368)
+        Me.Label8.Location = New System.Drawing.Point(8, 8)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(66, 13)
         Me.Label8.TabIndex = 35
@@ -881,7 +881,7 @@ Partial Class FrmPrincipal
         '
         'BtnExaminarGCAC
         '
-        Me.BtnExaminarGCAC.Location = New System.Drawing.Point(3384, 3388)
+        Me.BtnExaminarGCAC.Location = New System.Drawing.Point(400, 24)
         Me.BtnExaminarGCAC.Name = "BtnExaminarGCAC"
         Me.BtnExaminarGCAC.Size = New System.Drawing.Size(112, 27)
         Me.BtnExaminarGCAC.TabIndex = 31
@@ -892,7 +892,7 @@ Partial Class FrmPrincipal
         '
         Me.TxtCarpetaGCAEC.BackColor = System.Drawing.Color.White
         Me.TxtCarpetaGCAEC.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TxtCarpetaGCAEC.Location = New System.Drawing.Point(3424, 3428)
+        Me.TxtCarpetaGCAEC.Location = New System.Drawing.Point(8, 26)
         Me.TxtCarpetaGCAEC.Name = "TxtCarpetaGCAEC"
         Me.TxtCarpetaGCAEC.ReadOnly = True
         Me.TxtCarpetaGCAEC.Size = New System.Drawing.Size(384, 23)
@@ -901,7 +901,7 @@ Partial Class FrmPrincipal
         'MenuStrip1
         '
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArchivoToolStripMenuItem, Me.AyudaToolStripMenuItem})
-        Me.MenuStrip1.Location = New System.Drawing.Point(3460, 3464)
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(436, 24)
         Me.MenuStrip1.TabIndex = 5
@@ -941,7 +941,7 @@ Partial Class FrmPrincipal
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(3544, 3548)
+        Me.ClientSize = New System.Drawing.Size(560, 590)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.MenuStrip1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
