@@ -232,7 +232,7 @@ Partial Public Class FrmPrincipal
 
 #Region "GenerarChecksumsArchivosCarpeta"
 
-    Private Sub BtnExaminarGCAC_Click(sender As Object, e As EventArgs)
+    Private Sub BtnExaminarGCAC_Click(sender As Object, e As EventArgs) Handles BtnExaminarGCAC.Click
         If FolderBrowserDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             TxtCarpetaGCAEC.Text = FolderBrowserDialog1.SelectedPath
         End If
@@ -254,13 +254,13 @@ Partial Public Class FrmPrincipal
         BtnDetenerGCAC.Enabled = True
         BtnExportarGCAC.Enabled = True
 
-        ' opcion holds the FileIO.SearchOption value as an Integer, and that value is passed on to
-        ' every GetFiles call below.
+        ' opcion holds the System.IO.SearchOption value as an Integer, and that value is passed on
+        ' to every GenerarChecksums call below.
         Dim opcion As Integer
         If ChkEscanearRecursivamente.Checked = True Then
-            opcion = FileIO.SearchOption.SearchAllSubDirectories
+            opcion = SearchOption.AllDirectories
         Else
-            opcion = FileIO.SearchOption.SearchTopLevelOnly
+            opcion = SearchOption.TopDirectoryOnly
         End If
 
         If ChkSoloArchivosPE.Checked = True Then
@@ -268,13 +268,13 @@ Partial Public Class FrmPrincipal
             ' With the PE-only option, GetFiles runs once per extension. Results are appended
             ' grouped by extension in this order, ending with .exe, and the mask text box is not
             ' used.
-            GenerarChecksums(".acm", opcion)
-            GenerarChecksums(".ax", opcion)
-            GenerarChecksums(".cpl", opcion)
-            GenerarChecksums(".dll", opcion)
-            GenerarChecksums(".drv", opcion)
-            GenerarChecksums(".efi", opcion)
-            GenerarChecksums(".exe", opcion)
+            GenerarChecksums("*.acm", opcion)
+            GenerarChecksums("*.ax", opcion)
+            GenerarChecksums("*.cpl", opcion)
+            GenerarChecksums("*.dll", opcion)
+            GenerarChecksums("*.drv", opcion)
+            GenerarChecksums("*.efi", opcion)
+            GenerarChecksums("*.exe", opcion)
         Else
             ' Without the PE-only option, the mask text is passed exactly as typed.
             GenerarChecksums(TxtMascaraGCAC.Text, opcion)
@@ -282,19 +282,21 @@ Partial Public Class FrmPrincipal
         End If
 
         '0Deshabilitamos las opciones necesaarias
-        'Deshabilitamos botón examinar
-        'Deshabilitamos grupo checksums
-        'Deshabilitamos grupo opciones
+        'Habilitamos botón examinar
+        'Habilitamos grupo checksums
+        'Habilitamos grupo opciones
         'Ocultamos progres bar
         'Deshabilitamos botón detener
-        'Deshabilitamos botón exportar
+        'Habilitamos botón exportar
+        'Habilitamos botón generar checksums
         BtnExaminarGCAC.Enabled = True
         GBChecksumsGCAC.Enabled = True
         GBOpcionesGCAC.Enabled = True
-        PBContinuoGCAC.Visible = True
-        PBVacioGCAC.Visible = True
-        BtnDetenerGCAC.Enabled = True
+        PBContinuoGCAC.Visible = False
+        PBVacioGCAC.Visible = False
+        BtnDetenerGCAC.Enabled = False
         BtnExportarGCAC.Enabled = True
+        BtnEscanearGCAC.Enabled = True
     End Sub
     ''' <summary>
     ''' Appends one block per file: a header with the full path, then one line for each checked
@@ -303,9 +305,8 @@ Partial Public Class FrmPrincipal
     ''' </summary>
     Private Sub listarArchivos(ByVal _fichero As String)
 
-
         '-Muestra el fichero
-        TxtResultadosGCAC.Text = TxtResultadosGCAC.Text & MsgActualmenteProcesando & Path.GetFullPath(_fichero) & "]"
+        AgregarResultadoGCAC(MsgActualmenteProcesando & Path.GetFullPath(_fichero) & "]")
 
         'MD5
         '-Saltamos de línea
@@ -314,9 +315,8 @@ Partial Public Class FrmPrincipal
         'Seleccionamos el checksum MD5.
         If ChkMD5GCAC.Checked = True Then
             ' obtenerhash is called once for every checked algorithm, so each algorithm handles
-            ' the file separately. Each append assigns the whole accumulated text back to the text
-            ' box.
-            TxtResultadosGCAC.Text = TxtResultadosGCAC.Text & EtiquetaMD5 & obtenerhash(MD5, _fichero) & vbCrLf & vbCrLf
+            ' the file separately. Each append goes through AgregarResultadoGCAC.
+            AgregarResultadoGCAC(EtiquetaMD5 & obtenerhash(MD5, _fichero) & vbCrLf & vbCrLf)
 
             '-Saltamos de línea
             AddLineasArchivoGCAC()
@@ -325,7 +325,7 @@ Partial Public Class FrmPrincipal
         'SHA1
         'Seleccionamos el checksum SHA1.
         If ChkSHA1GCAC.Checked = True Then
-            TxtResultadosGCAC.Text = TxtResultadosGCAC.Text & EtiquetaSHA1 & obtenerhash(SHA1, _fichero) & vbCrLf & vbCrLf
+            AgregarResultadoGCAC(EtiquetaSHA1 & obtenerhash(SHA1, _fichero) & vbCrLf & vbCrLf)
 
             '-Saltamos de línea
             AddLineasArchivoGCAC()
@@ -334,7 +334,7 @@ Partial Public Class FrmPrincipal
         'SHA256
         'Seleccionamos el checksum SHA256.
         If ChkSHA256GCAC.Checked = True Then
-            TxtResultadosGCAC.Text = TxtResultadosGCAC.Text & EtiquetaSHA256 & obtenerhash(SHA256, _fichero) & vbCrLf & vbCrLf
+            AgregarResultadoGCAC(EtiquetaSHA256 & obtenerhash(SHA256, _fichero) & vbCrLf & vbCrLf)
 
             '-Saltamos de línea
             AddLineasArchivoGCAC()
@@ -343,7 +343,7 @@ Partial Public Class FrmPrincipal
         'SHA384
         'Seleccionamos el checksum SHA384.
         If ChkSHA384GCAC.Checked = True Then
-            TxtResultadosGCAC.Text = TxtResultadosGCAC.Text & EtiquetaSHA384 & obtenerhash(SHA384, _fichero) & vbCrLf & vbCrLf
+            AgregarResultadoGCAC(EtiquetaSHA384 & obtenerhash(SHA384, _fichero) & vbCrLf & vbCrLf)
 
             '-Saltamos de línea
             AddLineasArchivoGCAC()
@@ -351,13 +351,13 @@ Partial Public Class FrmPrincipal
         'SHA512
         'Seleccionamos el checksum SHA512.
         If ChkSHA512GCAC.Checked = True Then
-            TxtResultadosGCAC.Text = TxtResultadosGCAC.Text & EtiquetaSHA512 & obtenerhash(SHA512, _fichero) & vbCrLf & vbCrLf
+            AgregarResultadoGCAC(EtiquetaSHA512 & obtenerhash(SHA512, _fichero) & vbCrLf & vbCrLf)
 
             '-Saltamos de línea
             AddLineasArchivoGCAC()
         End If
         '-Saltamos de línea
-        TxtResultadosGCAC.Text = TxtResultadosGCAC.Text & vbCrLf
+        AgregarResultadoGCAC(vbCrLf)
         ' This extra blank line separates this file's block from the next one.
         AddLineasArchivoGCAC()
     End Sub

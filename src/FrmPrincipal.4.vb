@@ -4,7 +4,7 @@ Imports System.Threading
 Partial Public Class FrmPrincipal
     Inherits System.Windows.Forms.Form
     Private CGAC As Thread
-    Private GAC_Maximo As Integer
+    Private GAC_Maximo As Long
 
     'Requerido por el Diseñador de Windows Forms
 
@@ -49,16 +49,15 @@ Partial Public Class FrmPrincipal
                     'Cehcar si el archi vo sobrepasa el limite establecido
                     Dim GCAC_Archivo_Detalle As New FileInfo(GCAC_Archivo)
 
-                    ' A file is kept only when its length exceeds GAC_Maximo. Because GAC_Maximo
-                    ' is never negative, empty files fail that test whichever way
-                    ' ChkOmitirArchivos0Bytes is set. In the ElseIf, Checked = 0 is true when the
-                    ' box is unchecked.
-                    If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
+                    ' A file is kept only when its length is at most GAC_Maximo and, while
+                    ' ChkOmitirArchivos0Bytes is checked, above 0. In the ElseIf, Checked = 0 is
+                    ' true when the box is unchecked.
+                    If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length <= GAC_Maximo)) = True Then
                         If GCAC_Archivo_Detalle.Length > 0 Then
                             listarArchivos(GCAC_Archivo)
                         End If
-                    ElseIf (ChkOmitirArchivos0Bytes.Checked = 0 And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
-                        'Ahora si solo contar los archivos mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
+                    ElseIf (ChkOmitirArchivos0Bytes.Checked = 0 And (GCAC_Archivo_Detalle.Length <= GAC_Maximo)) = True Then
+                        'Ahora si solo contar los archivos no mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
                         listarArchivos(GCAC_Archivo)
                     End If
 
@@ -82,12 +81,12 @@ Partial Public Class FrmPrincipal
                             'Cehcar si el archi vo sobrepasa el limite establecido
                             Dim GCAC_Archivo_Detalle As New FileInfo(GCAC_GCAC_Archivo)
 
-                            If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
+                            If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length <= GAC_Maximo)) = True Then
                                 If GCAC_Archivo_Detalle.Length > 0 Then
                                     listarArchivos(GCAC_GCAC_Archivo)
                                 End If
-                            ElseIf ((ChkOmitirArchivos0Bytes.Checked) = 0 And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
-                                'Ahora si solo contar los archivos mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
+                            ElseIf ((ChkOmitirArchivos0Bytes.Checked) = 0 And (GCAC_Archivo_Detalle.Length <= GAC_Maximo)) = True Then
+                                'Ahora si solo contar los archivos no mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
                                 listarArchivos(GCAC_GCAC_Archivo)
                             End If
 
@@ -107,12 +106,12 @@ Partial Public Class FrmPrincipal
                     'Cehcar si el archi vo sobrepasa el limite establecido
                     Dim GCAC_Archivo_Detalle As New FileInfo(GCAC_Archivo)
 
-                    If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
+                    If (ChkOmitirArchivos0Bytes.Checked And (GCAC_Archivo_Detalle.Length <= GAC_Maximo)) = True Then
                         If GCAC_Archivo_Detalle.Length > 0 Then
                             listarArchivos(GCAC_Archivo)
                         End If
-                    ElseIf ((ChkOmitirArchivos0Bytes.Checked) = 0 And (GCAC_Archivo_Detalle.Length > GAC_Maximo)) = True Then
-                        'Ahora si solo contar los archivos mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
+                    ElseIf ((ChkOmitirArchivos0Bytes.Checked) = 0 And (GCAC_Archivo_Detalle.Length <= GAC_Maximo)) = True Then
+                        'Ahora si solo contar los archivos no mayores que Convert.ToInt32(NUDTamañoSuperior.Value * 1024 * 1024)
                         listarArchivos(GCAC_Archivo)
                     End If
 
@@ -133,14 +132,28 @@ Partial Public Class FrmPrincipal
         TxtResultadosGCAC.ScrollToCaret()
     End Sub
 
+    ''' <summary>
+    ''' Appends texto to TxtResultadosGCAC on the form's own thread, to which the scan's thread
+    ''' hands it: under Mono, writing to the box from another thread while it paints hangs the scan.
+    ''' Detener disables itself before it clears the box, so a text still queued by the stopped
+    ''' scan is dropped.
+    ''' </summary>
+    Private Sub AgregarResultadoGCAC(ByVal texto As String)
+        If InvokeRequired Then
+            Invoke(New Action(Of String)(AddressOf AgregarResultadoGCAC), texto)
+        ElseIf BtnDetenerGCAC.Enabled Then
+            TxtResultadosGCAC.Text &= texto
+        End If
+    End Sub
+
     Private Sub AddLineasArchivoGCAC()
-        TxtResultadosGCAC.Text &= vbCrLf
-        ScrollTextBoxGCAC()
+        AgregarResultadoGCAC(vbCrLf)
+        Invoke(New MethodInvoker(AddressOf ScrollTextBoxGCAC))
     End Sub
 #End Region
 
 #Region "Interfaz Grafica"
-    Private Sub BtnDetenerGCAC_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BtnDetenerGCAC_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnDetenerGCAC.Click
         CGAC.Abort()
         BtnEscanearGCAC.Enabled = True
         BtnExaminarGCAC.Enabled = True
@@ -158,7 +171,7 @@ Partial Public Class FrmPrincipal
         ScrollTextBoxGCAC()
     End Sub
 
-    Private Sub BtnEscanearGCAC_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BtnEscanearGCAC_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnEscanearGCAC.Click
         BtnEscanearGCAC.Enabled = False
         BtnExaminarGCAC.Enabled = False
 
@@ -172,9 +185,10 @@ Partial Public Class FrmPrincipal
 
         If ChkOmitirTamañoSuperior.Checked = True Then
             ' The limit is in megabytes. For example, 5 becomes 5 * 1024 * 1024 = 5,242,880 bytes.
-            ' When the box is unchecked, GAC_Maximo keeps its previous value, which is 0 before
-            ' any limit has been set.
-            GAC_Maximo = CInt(NUDTamañoSuperior.Value * 1024 * 1024)
+            ' When the box is unchecked, no length is above the limit.
+            GAC_Maximo = CLng(NUDTamañoSuperior.Value * 1024 * 1024)
+        Else
+            GAC_Maximo = Long.MaxValue
         End If
 
         ' Clears the previous run's results before the new thread starts adding lines.
@@ -187,13 +201,13 @@ Partial Public Class FrmPrincipal
 
     End Sub
 
-    Private Sub ChkSoloArchivosPE_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ChkSoloArchivosPE_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ChkSoloArchivosPE.CheckedChanged
         If ChkSoloArchivosPE.Checked = True Then
-            ' The mask box is usable only while ChkSoloArchivosPE is checked.
-            TxtMascaraGCAC.Enabled = True
+            ' The scan ignores the mask while ChkSoloArchivosPE is checked, so its box is disabled.
+            TxtMascaraGCAC.Enabled = False
             Exit Sub
         End If
-        TxtMascaraGCAC.Enabled = False
+        TxtMascaraGCAC.Enabled = True
     End Sub
 
     ''' <summary>
@@ -207,7 +221,7 @@ Partial Public Class FrmPrincipal
         FrmAcercaDe.ShowDialog()
     End Sub
 
-    Private Sub BtnExportarGCAC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnExportarGCAC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExportarGCAC.Click
         'El nombre de archivo principal sera "HASHING_FileChecksumTool". Seguido del nombre de la carpeta donde se realizo la pasada
         SaveFileDialog1.FileName = "HASHING_FileChecksumTool" & Path.GetFileName(TxtCarpetaGCAEC.Text) & ".txt"
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then

@@ -1,7 +1,9 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Shows the program's own main form and pumps its messages while a worker thread runs.
+''' Shows the program's own main form and waits for its worker threads. Under Mono, pumping
+''' messages while a worker writes to the form can deadlock in X11, so the wait only polls and the
+''' messages are pumped once the worker is done.
 ''' </summary>
 Module Ayuda
 
@@ -19,6 +21,29 @@ Module Ayuda
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End While
+    End Sub
+
+    ''' <summary>Once a form that esElDialogo picks is open, as a modal dialog is, runs accion on it.</summary>
+    Sub CuandoSeAbra(ByVal esElDialogo As Func(Of Form, Boolean), ByVal accion As Action(Of Form))
+        Dim timer As New Timer() With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialogo As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(esElDialogo)
+                                   If dialogo IsNot Nothing Then
+                                       timer.Dispose()
+                                       accion(dialogo)
+                                   End If
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Answers the form's next "Exportar como..." dialog (Mono's own) with ruta.</summary>
+    Sub GuardarComo(ByVal ruta As String)
+        CuandoSeAbra(Function(f) f.Text = "Exportar como...",
+                     Sub(dialogo)
+                         Dim controles = dialogo.Controls.Cast(Of Control)()
+                         controles.First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = ruta
+                         controles.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                     End Sub)
     End Sub
 
 End Module

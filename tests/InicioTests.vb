@@ -33,20 +33,12 @@ Public Class InicioTests
     Public Sub AcercaDeAbreElDialogoYAceptarLoCierra()
         Using form As FrmPrincipal = AbrirFormulario()
             Dim titulo As String = Nothing
-            Dim timer As New Timer() With {.Interval = 200}
-            AddHandler timer.Tick, Sub()
-                                       For Each abierto As Form In Application.OpenForms
-                                           If TypeOf abierto Is FrmAcercaDe Then
-                                               timer.Stop()
-                                               titulo = abierto.Text
-                                               CType(abierto, FrmAcercaDe).BtnAceptar.PerformClick()
-                                               Exit For
-                                           End If
-                                       Next
-                                   End Sub
-            timer.Start()
+            CuandoSeAbra(Function(f) TypeOf f Is FrmAcercaDe,
+                         Sub(dialogo)
+                             titulo = dialogo.Text
+                             CType(dialogo, FrmAcercaDe).BtnAceptar.PerformClick()
+                         End Sub)
             form.AcercaDeToolStripMenuItem.PerformClick()
-            timer.Dispose()
             Assert.Equal("Acerca de", titulo)
         End Using
     End Sub
