@@ -115,9 +115,10 @@ Partial Public Class FrmPrincipal
 
         '02 Comprobamos los checksum
         Dim ChecksumIntroducidoVer As String = TxtChecksumVer.Text
-        ' Any difference between the computed and the entered string, including an empty result,
-        ' is reported as an incorrect checksum.
-        If ChecksumArchivoVer = ChecksumIntroducidoVer Then
+        ' Case is ignored, as PrintByteArray returns lower case and checksums are often published
+        ' in upper case. Any other difference, including an empty result, is reported as an
+        ' incorrect checksum.
+        If String.Equals(ChecksumArchivoVer, ChecksumIntroducidoVer, StringComparison.OrdinalIgnoreCase) Then
             LblMensajeVer.ForeColor = Color.Green
             LblMensajeVer.Text = MsgChecksumCorrecto
         Else
