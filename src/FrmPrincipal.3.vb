@@ -306,6 +306,7 @@ Partial Public Class FrmPrincipal
     ''' </summary>
     Private Sub listarArchivos(ByVal _fichero As String)
 
+
         '-Muestra el fichero
         AgregarResultadoGCAC(MsgActualmenteProcesando & Path.GetFullPath(_fichero) & "]")
 
