@@ -1,9 +1,8 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Shows the program's own main form and waits for its worker threads. Under Mono, pumping
-''' messages while a worker writes to the form can deadlock in X11, so the wait only polls and the
-''' messages are pumped once the worker is done.
+''' Shows the program's own main form and waits for its worker threads, pumping its messages as
+''' Application.Run would, since the folder scan hands its results to the form's thread.
 ''' </summary>
 Module Ayuda
 
