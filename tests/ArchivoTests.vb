@@ -68,7 +68,7 @@ Public Class ArchivoTests
     Public Sub ExportarAArchivoEscribeLosHashes()
         Calcular()
         Dim destino As String = archivo & ".txt"
-        GuardarComo(destino)
+        GuardarComo(form.SaveFileDialog1, destino)
         form.BtnExportarTxt.PerformClick()
         Dim texto As String = File.ReadAllText(destino)
         File.Delete(destino)

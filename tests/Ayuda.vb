@@ -35,11 +35,15 @@ Module Ayuda
         timer.Start()
     End Sub
 
-    ''' <summary>Answers the form's next "Exportar como..." dialog (Mono's own) with ruta.</summary>
-    Sub GuardarComo(ByVal ruta As String)
-        CuandoSeAbra(Function(f) f.Text = "Exportar como...",
-                     Sub(dialogo)
-                         Dim controles = dialogo.Controls.Cast(Of Control)()
+    ''' <summary>
+    ''' Answers the form's dialogo (Mono's own window) with ruta, from ruta's folder:
+    ''' Mono reopens the folder it last used, and refuses to save while that folder is gone.
+    ''' </summary>
+    Sub GuardarComo(ByVal dialogo As SaveFileDialog, ByVal ruta As String)
+        dialogo.InitialDirectory = IO.Path.GetDirectoryName(ruta)
+        CuandoSeAbra(Function(f) f.Text = dialogo.Title,
+                     Sub(ventana)
+                         Dim controles = ventana.Controls.Cast(Of Control)()
                          controles.First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = ruta
                          controles.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
                      End Sub)

@@ -63,7 +63,7 @@ Public Class CarpetaTests
     Public Sub ExportarResultadosEscribeElArchivoElegido()
         Escanear()
         Dim destino As String = Path.Combine(raiz, "exportado.txt")
-        GuardarComo(destino)
+        GuardarComo(form.SaveFileDialog1, destino)
         form.BtnExportarGCAC.PerformClick()
         Dim texto As String = File.ReadAllText(destino)
         Assert.StartsWith("=== RESULTADOS EXTRAIDOS DE FILECHECKSUMTOOL ===", texto)
