@@ -118,7 +118,7 @@ Partial Public Class FrmPrincipal
                 Next
             End If
 
-        Catch ex_NoExiste As FileNotFoundException
+        Catch ex_NoExiste As Exception When TypeOf ex_NoExiste Is DirectoryNotFoundException OrElse TypeOf ex_NoExiste Is ArgumentException
             'Si el archivo especificado (carpeta actual) no se encuentra, no hay nada que hacer
             TxtResultadosGCAC.Text &= "El archivo o directorio '" & GCAC_RutaVirtual & "' no ha sido encontrado." & vbNewLine
         End Try

@@ -98,6 +98,14 @@ Public Class CarpetaTests
     End Sub
 
     <Fact>
+    Public Sub UnaCarpetaQueNoSeEncuentraSeInformaEnLosResultados()
+        For Each ruta In {Path.Combine(raiz, "no-existe"), ""}
+            form.TxtCarpetaGCAEC.Text = ruta
+            Assert.Contains("El archivo o directorio '" & ruta & "' no ha sido encontrado.", Escanear())
+        Next
+    End Sub
+
+    <Fact>
     Public Sub DetenerParaElEscaneoYBorraLosResultados()
         For i As Integer = 1 To 3000
             File.WriteAllText(Path.Combine(raiz, "sub", i & ".txt"), i.ToString())
