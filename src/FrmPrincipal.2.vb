@@ -9,9 +9,9 @@ Partial Public Class FrmPrincipal
             SaveFileDialog1.FileName = "Checksums de " & Path.GetFileName(TxtRutaArchivoGen.Text) & ".txt"
             If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                 Dim ruta As String = SaveFileDialog1.FileName
-                ' The second argument True opens the file in append mode, so saving over an
-                ' existing file adds this block to its end instead of replacing it.
-                Dim FSW As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(ruta, True)
+                ' The second argument False replaces an existing file, whose overwrite the save
+                ' dialog has already confirmed, instead of adding this block to its end.
+                Dim FSW As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(ruta, False)
                 FSW.WriteLine("Checksums de " & Path.GetFileName(TxtRutaArchivoGen.Text))
                 FSW.WriteLine("")
                 If TxtMD5.Text <> "" Then FSW.WriteLine("MD5: " & TxtMD5.Text)

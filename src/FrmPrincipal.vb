@@ -154,9 +154,9 @@ Partial Public Class FrmPrincipal
                 Return True
         End Select
 
+        Dim fs As System.IO.FileStream = Nothing
         Try
             Dim fileData As Byte()
-            Dim fs As System.IO.FileStream
 
             fs = System.IO.File.OpenRead(file_name)
             ' ComputeHash reads from the stream's current position to the end, so it must start at
@@ -170,7 +170,9 @@ Partial Public Class FrmPrincipal
 
         Catch ex As Exception
             ' Any error while opening or reading the file, such as a missing file or denied
-            ' access, ends here with this fixed text instead of a digest.
+            ' access, ends here with this fixed text instead of a digest. A file that was opened is
+            ' closed first, so a read that fails partway leaves it unlocked.
+            If fs IsNot Nothing Then fs.Close()
             Return "No se pudo calcular el hash"
         End Try
     End Function
