@@ -49,10 +49,8 @@ Partial Public Class FrmPrincipal
         TxtSHA256.Text = ""
         TxtSHA384.Text = ""
         TxtSHA512.Text = ""
-        ' Turns off the cross-thread check so CalcularChecksums, running on the thread started
-        ' below, can set control text and Enabled directly. With the check on, those writes throw
-        ' InvalidOperationException.
-        Control.CheckForIllegalCrossThreadCalls = False
+        ' CalcularChecksums runs on the thread started below and hands every change to a control
+        ' to the form's thread.
         Dim T As New Threading.Thread(AddressOf CalcularChecksums)
         ' The placeholders are set before Start, so the worker always overwrites them. An
         ' unchecked algorithm keeps its box empty, and both export handlers skip empty boxes.
@@ -68,31 +66,43 @@ Partial Public Class FrmPrincipal
     ''' Runs on the background thread. The check boxes are disabled first so the Checked values read
     ''' below cannot change mid-run. The hashes are computed one after another, and the buttons come
     ''' back only after the last one finishes.
+    ''' Each hash is computed here, and every change to a control is handed to the form's thread.
     ''' </summary>
     Private Sub CalcularChecksums()
-        PBChecksumVacioGen.Visible = True
-        ChkMD5.Enabled = False
-        ChkSHA1.Enabled = False
-        ChkSHA256.Enabled = False
-        ChkSHA384.Enabled = False
-        ChkSHA512.Enabled = False
+        EnElFormulario(Sub()
+            PBChecksumVacioGen.Visible = True
+            ChkMD5.Enabled = False
+            ChkSHA1.Enabled = False
+            ChkSHA256.Enabled = False
+            ChkSHA384.Enabled = False
+            ChkSHA512.Enabled = False
+        End Sub)
         ' The path is read once so every hash is taken of the same file, even if the text box
         ' changes during the run.
         Dim rutaarch As String = TxtRutaArchivoGen.Text
-        If ChkMD5.Checked = True Then TxtMD5.Text = CStr(obtenerhash("MD5", rutaarch))
-        If ChkSHA1.Checked = True Then TxtSHA1.Text = CStr(obtenerhash("SHA1", rutaarch))
-        If ChkSHA256.Checked = True Then TxtSHA256.Text = CStr(obtenerhash("SHA256", rutaarch))
-        If ChkSHA384.Checked = True Then TxtSHA384.Text = CStr(obtenerhash("SHA384", rutaarch))
-        If ChkSHA512.Checked = True Then TxtSHA512.Text = CStr(obtenerhash("SHA512", rutaarch))
-        ChkMD5.Enabled = True
-        ChkSHA1.Enabled = True
-        ChkSHA256.Enabled = True
-        ChkSHA384.Enabled = True
-        ChkSHA512.Enabled = True
-        BtnExportarTxt.Enabled = True
-        BtnExportarPortapapeles.Enabled = True
-        BtnCalcularChecksums.Enabled = True
-        PBChecksumVacioGen.Visible = False
+        If ChkMD5.Checked = True Then PonerTextoGen(TxtMD5, CStr(obtenerhash("MD5", rutaarch)))
+        If ChkSHA1.Checked = True Then PonerTextoGen(TxtSHA1, CStr(obtenerhash("SHA1", rutaarch)))
+        If ChkSHA256.Checked = True Then PonerTextoGen(TxtSHA256, CStr(obtenerhash("SHA256", rutaarch)))
+        If ChkSHA384.Checked = True Then PonerTextoGen(TxtSHA384, CStr(obtenerhash("SHA384", rutaarch)))
+        If ChkSHA512.Checked = True Then PonerTextoGen(TxtSHA512, CStr(obtenerhash("SHA512", rutaarch)))
+        EnElFormulario(Sub()
+            ChkMD5.Enabled = True
+            ChkSHA1.Enabled = True
+            ChkSHA256.Enabled = True
+            ChkSHA384.Enabled = True
+            ChkSHA512.Enabled = True
+            BtnExportarTxt.Enabled = True
+            BtnExportarPortapapeles.Enabled = True
+            BtnCalcularChecksums.Enabled = True
+            PBChecksumVacioGen.Visible = False
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Sets the text of a hash box on the form's thread, to which CalcularChecksums hands it.
+    ''' </summary>
+    Private Sub PonerTextoGen(ByVal caja As TextBox, ByVal texto As String)
+        EnElFormulario(Sub() caja.Text = texto)
     End Sub
 
     Private Sub BtnExportarPortapapeles_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnExportarPortapapeles.Click

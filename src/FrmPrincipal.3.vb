@@ -93,22 +93,24 @@ Partial Public Class FrmPrincipal
         End If
     End Sub
     Private Sub ThreadVerificarChecksumsArchivoSeleccionado()
-        ' This worker thread sets control properties directly. Turning off the cross-thread check
-        ' is process-wide, not limited to this form.
-        System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
-        '00 Habilitamos las opciones necesaarias
-        '01 Habilitar botón examinar
-        '03 Habilitar botón Verificar
-        '05 Habilitar textbox checksum
+        ' This worker thread hands every change to a control to the form's thread. The inputs
+        ' stay disabled until the result is shown, so the checksum compared is the one validated
+        ' and a second verification can't start meanwhile.
+        '00 Deshabilitamos las opciones necesaarias
+        '01 Deshabilitar botón examinar
+        '03 Deshabilitar botón Verificar
+        '05 Deshabilitar textbox checksum
         '08 Mostrar progres bar
-        BtnExaminarVer.Enabled = True
-        BtnPegarVer.Enabled = True
-        TxtChecksumVer.Enabled = True
-        BtnVerificar.Enabled = True
-        ' The progress bars stay visible while obtenerhash reads the file. They are hidden again
-        ' at the end of this method.
-        PBChecksumVacioVer.Visible = True
-        PBChecksumContinuoVer.Visible = True
+        EnElFormulario(Sub()
+            BtnExaminarVer.Enabled = False
+            BtnPegarVer.Enabled = False
+            TxtChecksumVer.Enabled = False
+            BtnVerificar.Enabled = False
+            ' The progress bars stay visible while obtenerhash reads the file. They are hidden again
+            ' at the end of this method.
+            PBChecksumVacioVer.Visible = True
+            PBChecksumContinuoVer.Visible = True
+        End Sub)
 
         '01 Obtenemos el checksum del archivo
         Dim ChecksumArchivoVer As String = obtenerhash(CmbChecksumsVer.Text, TxtRutaArchivoVer.Text)
@@ -118,48 +120,53 @@ Partial Public Class FrmPrincipal
         ' Case is ignored, as PrintByteArray returns lower case and checksums are often published
         ' in upper case. Any other difference, including an empty result, is reported as an
         ' incorrect checksum.
-        If String.Equals(ChecksumArchivoVer, ChecksumIntroducidoVer, StringComparison.OrdinalIgnoreCase) Then
-            LblMensajeVer.ForeColor = Color.Green
-            LblMensajeVer.Text = MsgChecksumCorrecto
-        Else
-            LblMensajeVer.ForeColor = Color.Red
-            LblMensajeVer.Text = MsgChecksumIncorrecto
-        End If
-        '03 Habilitamos o deshabilitamos las opciones necesaarias
-        '01 Habilitar botón examinar
-        '02 Habilitar botón Pegar
-        '03 Habilitar textbox checksum
-        '04 Habilitar botón verificar
-        '06 Habilitar combobox
-        '09 Ocultar progres bar
-        BtnExaminarVer.Enabled = True
-        BtnPegarVer.Enabled = True
-        TxtChecksumVer.Enabled = True
-        BtnVerificar.Enabled = True
-        PBChecksumVacioVer.Visible = False
-        PBChecksumContinuoVer.Visible = False
-        ' The click handler disabled the algorithm combo, and this is where it is enabled again
-        ' once the result is shown.
-        CmbChecksumsVer.Enabled = True
+        EnElFormulario(Sub()
+            If String.Equals(ChecksumArchivoVer, ChecksumIntroducidoVer, StringComparison.OrdinalIgnoreCase) Then
+                LblMensajeVer.ForeColor = Color.Green
+                LblMensajeVer.Text = MsgChecksumCorrecto
+            Else
+                LblMensajeVer.ForeColor = Color.Red
+                LblMensajeVer.Text = MsgChecksumIncorrecto
+            End If
+            '03 Habilitamos o deshabilitamos las opciones necesaarias
+            '01 Habilitar botón examinar
+            '02 Habilitar botón Pegar
+            '03 Habilitar textbox checksum
+            '04 Habilitar botón verificar
+            '06 Habilitar combobox
+            '09 Ocultar progres bar
+            BtnExaminarVer.Enabled = True
+            BtnPegarVer.Enabled = True
+            TxtChecksumVer.Enabled = True
+            BtnVerificar.Enabled = True
+            PBChecksumVacioVer.Visible = False
+            PBChecksumContinuoVer.Visible = False
+            ' The click handler disabled the algorithm combo, and this is where it is enabled again
+            ' once the result is shown.
+            CmbChecksumsVer.Enabled = True
+        End Sub)
     End Sub
     Private Sub ThreadCompararArchivos()
         ' Both hashes are computed one after the other on this same thread, using the algorithm
         ' selected in the combo.
-        System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
-        '00 Habilitamos las opciones necesaarias
-        '01 Habilitar botón examinar Archivo 1
-        '02 Habilitar botón examinar Archivo 2
-        '03 Habilitar combo algoritmo checksum
-        '04 Habilitar botón comparar
+        ' The combo stays disabled meanwhile with the buttons, and every change to a control is
+        ' handed to the form's thread.
+        '00 Deshabilitamos las opciones necesaarias
+        '01 Deshabilitar botón examinar Archivo 1
+        '02 Deshabilitar botón examinar Archivo 2
+        '03 Deshabilitar combo algoritmo checksum
+        '04 Deshabilitar botón comparar
         '08 Mostrar progres bar
-        BtnExaminar1CMP.Enabled = True
-        BtnExaminar2CMP.Enabled = True
-        CmbChecksumCMP.Enabled = True
-        BtnCompararArchivos.Enabled = True
-        ' The bars stay visible while both files are hashed and are hidden at the end of this
-        ' method.
-        PBContinuoComparar.Visible = True
-        PBVacioComparar.Visible = True
+        EnElFormulario(Sub()
+            BtnExaminar1CMP.Enabled = False
+            BtnExaminar2CMP.Enabled = False
+            CmbChecksumCMP.Enabled = False
+            BtnCompararArchivos.Enabled = False
+            ' The bars stay visible while both files are hashed and are hidden at the end of this
+            ' method.
+            PBContinuoComparar.Visible = True
+            PBVacioComparar.Visible = True
+        End Sub)
 
 
         '01 Obtenemos el checksum del archivo1
@@ -169,27 +176,31 @@ Partial Public Class FrmPrincipal
         Dim checksumArchivo2CMP As String = obtenerhash(CmbChecksumCMP.Text, TxtArchivo2CMP.Text)
 
         '03 Comparamos los dos hash para verificar que son iguales
-        If checksumArchivo1CMP = checksumArchivo2CMP Then
-            LblMensajeCMP.ForeColor = Color.Green
-            LblMensajeCMP.Text = MsgCompararChecksumCorrecto
-        Else
+        ' Only hex digests prove the files equal: the text for a file that can't be read, or
+        ' True for an algorithm that obtenerhash doesn't know, is the same for any two files.
+        EnElFormulario(Sub()
+            If checksumArchivo1CMP = checksumArchivo2CMP And Not checksumArchivo1CMP Like "*[!0-9a-f]*" Then
+                LblMensajeCMP.ForeColor = Color.Green
+                LblMensajeCMP.Text = MsgCompararChecksumCorrecto
+            Else
 
-            LblMensajeCMP.ForeColor = Color.Red
-            LblMensajeCMP.Text = MsgCompararChecksumIncorrecto
-        End If
+                LblMensajeCMP.ForeColor = Color.Red
+                LblMensajeCMP.Text = MsgCompararChecksumIncorrecto
+            End If
 
-        '04 Habilitamos o deshabilitamos las opciones necesaarias
-        '01 Habilitar botón examinar Archivo 1
-        '02 Habilitar botón examinar Archivo 2
-        '03 Habilitar combo algoritmo checksum
-        '04 Habilitar botón comparar
-        '08 Ocultar progres bar
-        BtnExaminar1CMP.Enabled = True
-        BtnExaminar2CMP.Enabled = True
-        CmbChecksumCMP.Enabled = True
-        BtnCompararArchivos.Enabled = True
-        PBContinuoComparar.Visible = False
-        PBVacioComparar.Visible = False
+            '04 Habilitamos o deshabilitamos las opciones necesaarias
+            '01 Habilitar botón examinar Archivo 1
+            '02 Habilitar botón examinar Archivo 2
+            '03 Habilitar combo algoritmo checksum
+            '04 Habilitar botón comparar
+            '08 Ocultar progres bar
+            BtnExaminar1CMP.Enabled = True
+            BtnExaminar2CMP.Enabled = True
+            CmbChecksumCMP.Enabled = True
+            BtnCompararArchivos.Enabled = True
+            PBContinuoComparar.Visible = False
+            PBVacioComparar.Visible = False
+        End Sub)
     End Sub
 
     Private Sub TxtChecksumVer_Click(sender As Object, e As EventArgs) Handles TxtChecksumVer.Click
@@ -239,21 +250,24 @@ Partial Public Class FrmPrincipal
         End If
     End Sub
     Public Sub ThreadGenerarChecksumsArchivosCarpeta()
-        System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
-        '00 Habilitamos las opciones necesaarias
-        'Habilitamos botón examinar
-        'Habilitamos grupo checksums
-        'Habilitamos grupo opciones
+        ' Every change to a control is handed to the form's thread. The folder and the options
+        ' stay disabled until the scan ends or Detener is clicked.
+        '00 Habilitamos o deshabilitamos las opciones necesaarias
+        'Deshabilitamos botón examinar
+        'Deshabilitamos grupo checksums
+        'Deshabilitamos grupo opciones
         'Mostramos progres bar
         'Habilitamos botón detener
         'Habilitamos botón exportar
-        BtnExaminarGCAC.Enabled = True
-        GBChecksumsGCAC.Enabled = True
-        GBOpcionesGCAC.Enabled = True
-        PBContinuoGCAC.Visible = True
-        PBVacioGCAC.Visible = True
-        BtnDetenerGCAC.Enabled = True
-        BtnExportarGCAC.Enabled = True
+        EnElFormulario(Sub()
+            BtnExaminarGCAC.Enabled = False
+            GBChecksumsGCAC.Enabled = False
+            GBOpcionesGCAC.Enabled = False
+            PBContinuoGCAC.Visible = True
+            PBVacioGCAC.Visible = True
+            BtnDetenerGCAC.Enabled = True
+            BtnExportarGCAC.Enabled = True
+        End Sub)
 
         ' opcion holds the System.IO.SearchOption value as an Integer, and that value is passed on
         ' to every GenerarChecksums call below.
@@ -290,14 +304,16 @@ Partial Public Class FrmPrincipal
         'Deshabilitamos botón detener
         'Habilitamos botón exportar
         'Habilitamos botón generar checksums
-        BtnExaminarGCAC.Enabled = True
-        GBChecksumsGCAC.Enabled = True
-        GBOpcionesGCAC.Enabled = True
-        PBContinuoGCAC.Visible = False
-        PBVacioGCAC.Visible = False
-        BtnDetenerGCAC.Enabled = False
-        BtnExportarGCAC.Enabled = True
-        BtnEscanearGCAC.Enabled = True
+        EnElFormulario(Sub()
+            BtnExaminarGCAC.Enabled = True
+            GBChecksumsGCAC.Enabled = True
+            GBOpcionesGCAC.Enabled = True
+            PBContinuoGCAC.Visible = False
+            PBVacioGCAC.Visible = False
+            BtnDetenerGCAC.Enabled = False
+            BtnExportarGCAC.Enabled = True
+            BtnEscanearGCAC.Enabled = True
+        End Sub)
     End Sub
     ''' <summary>
     ''' Appends one block per file: a header with the full path, then one line for each checked

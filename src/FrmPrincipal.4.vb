@@ -15,9 +15,9 @@ Partial Public Class FrmPrincipal
     ''' </summary>
     Private Function ChecarPermisos(ByVal Ruta As String) As Boolean
         Try
-            ' The marker name is appended to Ruta as it is, so Ruta must end in a separator for
-            ' the file to land inside the folder. The marker is closed but left on disk.
-            File.Create(Ruta & "PDTGKSeIloDL5lSR.exist").Close()
+            ' The marker is created inside the folder Ruta, with or without a trailing separator,
+            ' and is deleted when it is closed, so the scan leaves no file behind.
+            File.Create(Path.Combine(Ruta, "PDTGKSeIloDL5lSR.exist"), 1, FileOptions.DeleteOnClose).Close()
             Return True
         Catch ex As Exception
             Return False
@@ -94,7 +94,7 @@ Partial Public Class FrmPrincipal
                             'Proceso: Cada carpeta, sus archivos coinciden con la mascara
                         Next
                     Else
-                        TxtResultadosGCAC.Text &= "Imposible agregar Checksums en la carpeta '" & GCAC_RutaVirtual & "' por falta de permisos." & vbNewLine
+                        AgregarResultadoGCAC("Imposible agregar Checksums en la carpeta '" & GCAC_RutaVirtual & "' por falta de permisos." & vbNewLine)
                     End If
                 Next
             Else
@@ -120,7 +120,10 @@ Partial Public Class FrmPrincipal
 
         Catch ex_NoExiste As Exception When TypeOf ex_NoExiste Is DirectoryNotFoundException OrElse TypeOf ex_NoExiste Is ArgumentException
             'Si el archivo especificado (carpeta actual) no se encuentra, no hay nada que hacer
-            TxtResultadosGCAC.Text &= "El archivo o directorio '" & GCAC_RutaVirtual & "' no ha sido encontrado." & vbNewLine
+            AgregarResultadoGCAC("El archivo o directorio '" & GCAC_RutaVirtual & "' no ha sido encontrado." & vbNewLine)
+        Catch ex_SinPermisos As UnauthorizedAccessException
+            'Una carpeta que no se puede leer detiene esta pasada, pero no el programa
+            AgregarResultadoGCAC("Imposible agregar Checksums en la carpeta '" & GCAC_RutaVirtual & "' por falta de permisos." & vbNewLine)
         End Try
     End Sub
 
@@ -140,7 +143,7 @@ Partial Public Class FrmPrincipal
     ''' </summary>
     Private Sub AgregarResultadoGCAC(ByVal texto As String)
         If InvokeRequired Then
-            Invoke(New Action(Of String)(AddressOf AgregarResultadoGCAC), texto)
+            EnElFormulario(Sub() AgregarResultadoGCAC(texto))
         ElseIf BtnDetenerGCAC.Enabled Then
             TxtResultadosGCAC.Text &= texto
         End If
@@ -148,7 +151,18 @@ Partial Public Class FrmPrincipal
 
     Private Sub AddLineasArchivoGCAC()
         AgregarResultadoGCAC(vbCrLf)
-        Invoke(New MethodInvoker(AddressOf ScrollTextBoxGCAC))
+        EnElFormulario(AddressOf ScrollTextBoxGCAC)
+    End Sub
+
+    ''' <summary>
+    ''' Runs accion on the form's thread for a worker thread, and waits for it. Once the form is
+    ''' closed there is no control left to change, and the worker goes on without it.
+    ''' </summary>
+    Private Sub EnElFormulario(ByVal accion As MethodInvoker)
+        Try
+            Invoke(accion)
+        Catch ex As InvalidOperationException When Not IsHandleCreated
+        End Try
     End Sub
 #End Region
 

@@ -28,7 +28,9 @@ Public Class ArchivoTests
     <Fact>
     Public Sub CalcularChecksumsDaLosHashesDeLosAlgoritmosMarcados()
         form.ChkSHA384.Checked = False
+        Dim cambios As List(Of String) = RegistrarCambios(form.ChkMD5, form.TxtMD5)
         Calcular()
+        Assert.DoesNotContain("otro hilo", cambios)
         Assert.Equal("900150983cd24fb0d6963f7d28e17f72", form.TxtMD5.Text)
         Assert.Equal("a9993e364706816aba3e25717850c26c9cd0d89d", form.TxtSHA1.Text)
         Assert.Equal(SHA256abc, form.TxtSHA256.Text)
@@ -83,8 +85,10 @@ Public Class ArchivoTests
         form.TxtRutaArchivoVer.Text = archivo
         form.CmbChecksumsVer.Text = "SHA256"
         form.TxtChecksumVer.Text = checksum
+        Dim cambios As List(Of String) = RegistrarCambios(form.BtnVerificar)
         form.BtnVerificar.PerformClick()
         Esperar(Function() form.CmbChecksumsVer.Enabled)
+        Assert.Equal({"False", "True"}, cambios)
         Return form.LblMensajeVer.Text
     End Function
 
@@ -113,10 +117,22 @@ Public Class ArchivoTests
         Try
             For Each contenido In {"abc", "abd"}
                 File.WriteAllText(otro, contenido)
+                Dim cambios As List(Of String) = RegistrarCambios(form.BtnCompararArchivos)
                 form.BtnCompararArchivos.PerformClick()
                 Esperar(Function() form.LblMensajeCMP.Text <> "" AndAlso Not form.PBVacioComparar.Visible)
                 Assert.Equal(If(contenido = "abc", "Los archivos son iguales", "Los archivos son diferentes"), form.LblMensajeCMP.Text)
+                Assert.Equal({"False", "True"}, cambios)
             Next
+            ' obtenerhash doesn't know "SHA-256", says so twice and gives both files the same text.
+            form.CmbChecksumCMP.Text = "SHA-256"
+            form.BtnCompararArchivos.PerformClick()
+            Esperar(Function()
+                        For Each mensaje In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToArray()
+                            mensaje.Invoke(New MethodInvoker(AddressOf mensaje.Close))
+                        Next
+                        Return form.LblMensajeCMP.Text <> ""
+                    End Function)
+            Assert.Equal("Los archivos son diferentes", form.LblMensajeCMP.Text)
         Finally
             File.Delete(otro)
         End Try

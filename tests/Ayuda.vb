@@ -22,6 +22,20 @@ Module Ayuda
         End While
     End Sub
 
+    ''' <summary>
+    ''' Records each change of the controls' Enabled or Text: the new Enabled value, or "otro hilo"
+    ''' where the change came from another thread than the form's.
+    ''' </summary>
+    Function RegistrarCambios(ByVal ParamArray controles As Control()) As List(Of String)
+        Dim lista As New List(Of String)
+        For Each control In controles
+            Dim registrar As EventHandler = Sub() lista.Add(If(control.InvokeRequired, "otro hilo", control.Enabled.ToString()))
+            AddHandler control.EnabledChanged, registrar
+            AddHandler control.TextChanged, registrar
+        Next
+        Return lista
+    End Function
+
     ''' <summary>Once a form that esElDialogo picks is open, as a modal dialog is, runs accion on it.</summary>
     Sub CuandoSeAbra(ByVal esElDialogo As Func(Of Form, Boolean), ByVal accion As Action(Of Form))
         Dim timer As New Timer() With {.Interval = 200}

@@ -42,7 +42,10 @@ Public Class CarpetaTests
 
     <Fact>
     Public Sub GenerarChecksumsListaCadaArchivoConSusHashes()
+        Dim cambios As List(Of String) = RegistrarCambios(form.GBOpcionesGCAC)
         Dim resultados As String = Escanear()
+        Assert.Equal({"False", "True"}, cambios)
+        Assert.Equal(5, Directory.GetFiles(raiz, "*", SearchOption.AllDirectories).Length)
         For Each archivo In {"a.txt", "b.dll", Path.Combine("sub", "c.txt"), Path.Combine("sub", "hondo", "d.exe")}
             Dim ruta As String = Path.Combine(raiz, archivo)
             Assert.Contains("Actualmente procesando: [" & ruta & "]", resultados)
@@ -99,10 +102,12 @@ Public Class CarpetaTests
 
     <Fact>
     Public Sub UnaCarpetaQueNoSeEncuentraSeInformaEnLosResultados()
+        Dim cambios As List(Of String) = RegistrarCambios(form.TxtResultadosGCAC)
         For Each ruta In {Path.Combine(raiz, "no-existe"), ""}
             form.TxtCarpetaGCAEC.Text = ruta
             Assert.Contains("El archivo o directorio '" & ruta & "' no ha sido encontrado.", Escanear())
         Next
+        Assert.DoesNotContain("otro hilo", cambios)
     End Sub
 
     <Fact>
