@@ -3,7 +3,7 @@ Imports System.Threading
 
 Partial Public Class FrmPrincipal
     Inherits System.Windows.Forms.Form
-    Private CGAC As Thread
+    Private ThreadGCAC As Thread
     Private GAC_Maximo As Long
 
     'Requerido por el Diseñador de Windows Forms
@@ -168,7 +168,7 @@ Partial Public Class FrmPrincipal
 
 #Region "Interfaz Grafica"
     Private Sub BtnDetenerGCAC_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnDetenerGCAC.Click
-        CGAC.Abort()
+        ThreadGCAC.Abort()
         BtnEscanearGCAC.Enabled = True
         BtnExaminarGCAC.Enabled = True
         GBChecksumsGCAC.Enabled = True
@@ -208,10 +208,10 @@ Partial Public Class FrmPrincipal
         ' Clears the previous run's results before the new thread starts adding lines.
         TxtResultadosGCAC.Clear()
         'Thread como en el hashgenerator para evitar que traque el programa...
-        CGAC = New Thread(AddressOf ThreadGenerarChecksumsArchivosCarpeta)
-        ' The scan runs on its own thread so the form keeps responding. CGAC is kept so the stop
+        ThreadGCAC = New Thread(AddressOf ThreadGenerarChecksumsArchivosCarpeta)
+        ' The scan runs on its own thread so the form keeps responding. ThreadGCAC is kept so the stop
         ' button can reach it.
-        CGAC.Start()
+        ThreadGCAC.Start()
 
     End Sub
 

@@ -117,7 +117,7 @@ Partial Public Class FrmPrincipal
 
         '02 Comprobamos los checksum
         Dim ChecksumIntroducidoVer As String = TxtChecksumVer.Text
-        ' Case is ignored, as PrintByteArray returns lower case and checksums are often published
+        ' Case is ignored, as BytesAHex returns lower case and checksums are often published
         ' in upper case. Any other difference, including an empty result, is reported as an
         ' incorrect checksum.
         EnElFormulario(Sub()

@@ -164,9 +164,9 @@ Partial Public Class FrmPrincipal
             fs.Position = 0
             fileData = hasher.ComputeHash(fs)
 
-            Dim aa = PrintByteArray(fileData)
+            Dim resultado = BytesAHex(fileData)
             fs.Close()
-            Return aa
+            Return resultado
 
         Catch ex As Exception
             ' Any error while opening or reading the file, such as a missing file or denied
@@ -177,7 +177,7 @@ Partial Public Class FrmPrincipal
         End Try
     End Function
 
-    Public Function PrintByteArray(ByVal array() As Byte)
+    Public Function BytesAHex(ByVal array() As Byte)
         Dim hex_value As String = ""
 
         Dim i As Integer
