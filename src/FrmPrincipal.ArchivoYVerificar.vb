@@ -80,11 +80,11 @@ Partial Public Class FrmPrincipal
         ' The path is read once so every hash is taken of the same file, even if the text box
         ' changes during the run.
         Dim rutaarch As String = TxtRutaArchivoGen.Text
-        If ChkMD5.Checked = True Then PonerTextoGen(TxtMD5, CStr(obtenerhash("MD5", rutaarch)))
-        If ChkSHA1.Checked = True Then PonerTextoGen(TxtSHA1, CStr(obtenerhash("SHA1", rutaarch)))
-        If ChkSHA256.Checked = True Then PonerTextoGen(TxtSHA256, CStr(obtenerhash("SHA256", rutaarch)))
-        If ChkSHA384.Checked = True Then PonerTextoGen(TxtSHA384, CStr(obtenerhash("SHA384", rutaarch)))
-        If ChkSHA512.Checked = True Then PonerTextoGen(TxtSHA512, CStr(obtenerhash("SHA512", rutaarch)))
+        If ChkMD5.Checked = True Then PonerTextoGen(TxtMD5, obtenerhash(MD5, rutaarch))
+        If ChkSHA1.Checked = True Then PonerTextoGen(TxtSHA1, obtenerhash(SHA1, rutaarch))
+        If ChkSHA256.Checked = True Then PonerTextoGen(TxtSHA256, obtenerhash(SHA256, rutaarch))
+        If ChkSHA384.Checked = True Then PonerTextoGen(TxtSHA384, obtenerhash(SHA384, rutaarch))
+        If ChkSHA512.Checked = True Then PonerTextoGen(TxtSHA512, obtenerhash(SHA512, rutaarch))
         EnElFormulario(Sub()
             ChkMD5.Enabled = True
             ChkSHA1.Enabled = True

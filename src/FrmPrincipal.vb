@@ -13,7 +13,7 @@ Partial Public Class FrmPrincipal
     ''' <summary>
     ''' 1000 * 60 * 60 = 3,600,000, which fits within the Integer range.
     ''' </summary>
-    Private ClsInterval As Integer = CInt(1000 * 60 * 60)
+    Private ClsInterval As Integer = 1000 * 60 * 60
 
     Private Const MD5 As String = "MD5"
     Private Const SHA1 As String = "SHA1"
