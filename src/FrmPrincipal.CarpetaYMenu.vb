@@ -192,9 +192,9 @@ Partial Public Class FrmPrincipal
         'Checar si el valor en NUD principal no sobrepasa la ram soportada por el sistema
         'Esto esta basado en el numero de memoria de cada Byte... No tengo la capacidad
         'para soportar mas de un Sistema :/
-        If NUDTamañoSuperior.Value > 2147483647 Then
+        If NUDTamañoSuperior.Value > Integer.MaxValue Then
             ' Caps the value at Int32.MaxValue before it is converted below.
-            NUDTamañoSuperior.Value = 2147483647
+            NUDTamañoSuperior.Value = Integer.MaxValue
         End If
 
         If ChkOmitirTamañoSuperior.Checked = True Then
