@@ -296,7 +296,6 @@ Partial Public Class FrmPrincipal
 
         End If
 
-        '0Deshabilitamos las opciones necesaarias
         'Habilitamos botón examinar
         'Habilitamos grupo checksums
         'Habilitamos grupo opciones
